@@ -119,8 +119,8 @@ Public Class LoginScreen
             qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg/ppd/ibformstest.pdf", 37)
         End If
         ProgressBar1.Value = 30
-        If UCase(Dir("c:\Ibcosppd", vbDirectory)) <> "IBCOSPPD" Then
-            MkDir("c:\Ibcosppd")
+        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> "IBCOSPPD" Then
+            MkDir(localpath("c:\ibcosppd"))
         End If
         qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg/ppd", 38)
         ppdcount = 0
@@ -219,13 +219,13 @@ Public Class LoginScreen
             ProgressBar1.Visible = False
             ButtonSave.Text = "Save"
         End If
-        If Directory.Exists("C:\POLI") = False Then
-            IO.Directory.CreateDirectory("C:\POLI")
+        If Directory.Exists(localpath("C:\POLI")) = False Then
+            IO.Directory.CreateDirectory(localpath("C:\POLI"))
         End If
         qfile = Format(DateAdd(DateInterval.Day, -7, DateTime.Now), "yyyyMMdd")
-        For Each foundFile As String In My.Computer.FileSystem.GetFiles("C:\POLI")
-            If Strings.Left(foundFile, 12) = "C:\POLI\log." Then
-                If Mid(foundFile, 13, 8) < qfile Then
+        For Each foundFile As String In My.Computer.FileSystem.GetFiles(localpath("C:\POLI"))
+            If Strings.Left(foundFile, Len(localpath("C:\POLI\log."))) = localpath("C:\POLI\log.") Then
+                If Mid(foundFile, Len(localpath("C:\POLI\log.")) + 1, 8) < qfile Then
                     My.Computer.FileSystem.DeleteFile(foundFile)
                 End If
             End If

@@ -126,9 +126,9 @@ endofsub:
 
         commout = ""
         If fileloc = 1 Then
-            sourceloc = "c:\ibcosppd\"
+            sourceloc = localpath("c:\ibcosppd\")
         Else
-            sourceloc = "c:\ibcosppd\std\"
+            sourceloc = localpath("c:\ibcosppd\std\")
         End If
         ' srvport is converted with CInt, so a non-numeric port ends in the error handler.
         Using client = New Renci.SshNet.SftpClient(srvip, CInt(srvport), prtadminname, srvpass)
@@ -143,7 +143,7 @@ endofsub:
                     s.SetLength(f.Length)
                     f.Read(s.GetBuffer, 0, Fix(f.Length))
                 End Using
-                client.UploadFile(s, targetloc, Nothing)
+                client.UploadFile(s, targetloc)
                 s.Close()
             End Using
             client.Disconnect()
@@ -171,9 +171,9 @@ endofsub:
 
         commout = ""
         If fileloc = 1 Then
-            sourceloc = "c:\ibcosppd\"
+            sourceloc = localpath("c:\ibcosppd\")
         Else
-            sourceloc = "c:\ibcosppd\std\"
+            sourceloc = localpath("c:\ibcosppd\std\")
         End If
         Using client = New Renci.SshNet.SftpClient(srvip, CInt(srvport), prtadminname, srvpass)
             client.Connect()
@@ -183,7 +183,7 @@ endofsub:
                     s.SetLength(f.Length)
                     f.Read(s.GetBuffer, 0, Fix(f.Length))
                 End Using
-                client.UploadFile(s, targetloc, Nothing)
+                client.UploadFile(s, targetloc)
                 s.Close()
             End Using
             client.Disconnect()
@@ -211,16 +211,16 @@ endofsub:
 
         commout = ""
         If fileloc = 1 Then
-            sourceloc = "c:\ibcosppd\"
+            sourceloc = localpath("c:\ibcosppd\")
         Else
-            sourceloc = "c:\ibcosppd\std\"
+            sourceloc = localpath("c:\ibcosppd\std\")
         End If
         Using client = New Renci.SshNet.SftpClient(srvip, CInt(srvport), prtadminname, srvpass)
             client.Connect()
             targetloc = "/usr/ibdata/politmp/ibformstest.pdf"
             Dim s = New MemoryStream()
             client.DownloadFile(targetloc, s, Nothing)
-            Dim fs = New System.IO.FileStream("d:\file.pdf", FileMode.Create, FileAccess.Write)
+            Dim fs = New System.IO.FileStream(localpath("d:\file.pdf"), FileMode.Create, FileAccess.Write)
             ' WriteTo copies the whole buffer whatever the stream position is, so no rewind is
             ' needed after DownloadFile.
             s.WriteTo(fs)
@@ -289,17 +289,26 @@ endofsub:
         logstring1 = Format(DateTime.Now, "yyyy-MM-dd HH:mm") & " CMD: " & cmdstring & Chr(13) + Chr(10)
         logstring2 = Format(DateTime.Now, "yyyy-MM-dd HH:mm") & " RETURN: " & Chr(13) + Chr(10) + logstring + Chr(13) + Chr(10)
 
-        My.Computer.FileSystem.WriteAllText("C://POLI/" & logfilename1, logstring1, True)
-        My.Computer.FileSystem.WriteAllText("C://POLI/" & logfilename1, logstring2, True)
-        My.Computer.FileSystem.WriteAllText("C://POLI/" & logfilename1, Chr(13) + Chr(10), True)
+        My.Computer.FileSystem.WriteAllText(localpath("C:\POLI\") & logfilename1, logstring1, True)
+        My.Computer.FileSystem.WriteAllText(localpath("C:\POLI\") & logfilename1, logstring2, True)
+        My.Computer.FileSystem.WriteAllText(localpath("C:\POLI\") & logfilename1, Chr(13) + Chr(10), True)
 
-        My.Computer.FileSystem.WriteAllText("C://POLI/" & logfilename2, logstring1, True)
-        My.Computer.FileSystem.WriteAllText("C://POLI/" & logfilename2, logstring2, True)
-        My.Computer.FileSystem.WriteAllText("C://POLI/" & logfilename2, Chr(13) + Chr(10), True)
+        My.Computer.FileSystem.WriteAllText(localpath("C:\POLI\") & logfilename2, logstring1, True)
+        My.Computer.FileSystem.WriteAllText(localpath("C:\POLI\") & logfilename2, logstring2, True)
+        My.Computer.FileSystem.WriteAllText(localpath("C:\POLI\") & logfilename2, Chr(13) + Chr(10), True)
 
         Return True
     End Function
 
+
+    ''' <summary>
+    ''' Returns a Windows path as written on Windows. Elsewhere the same path lies under the user's
+    ''' home folder, with the drive letter kept as a folder: C:\POLI\ gives ~/C/POLI/.
+    ''' </summary>
+    Public Function localpath(ByVal winpath As String) As String
+        If Path.DirectorySeparatorChar = "\" Then Return winpath
+        Return Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/" & Left(winpath, 1) & Replace(Mid(winpath, 3), "\", "/")
+    End Function
 
     ''' <summary>
     ''' Only direct children of parent are searched, not controls nested inside them.

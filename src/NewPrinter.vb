@@ -92,17 +92,16 @@ Public Class NewPrinter
 
         ' Dir returns the folder name when it exists and an empty string when it does not. The
         ' folder is created on first use so GetFiles below does not fail.
-        If UCase(Dir("c:\ibcosppd", vbDirectory)) <> UCase("IBCOSPPD") Then
-            MkDir("c:\ibcosppd")
+        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> UCase("IBCOSPPD") Then
+            MkDir(localpath("c:\ibcosppd"))
         End If
 
         SUPPPD.Items.Clear()
-        For Each foundfile As String In My.Computer.FileSystem.GetFiles("c:\ibcosppd\")
+        For Each foundfile As String In My.Computer.FileSystem.GetFiles(localpath("c:\ibcosppd\"))
             If Microsoft.VisualBasic.UCase(Microsoft.VisualBasic.Right(foundfile, 3)) = "PPD" Then
-                ' The 12 characters removed are exactly "c:\ibcosppd\", and the 4 removed next are
-                ' ".ppd". For example, c:\ibcosppd\laser.ppd is listed as "laser". If the folder
-                ' path changes, the 12 must change with it.
-                newstr = Microsoft.VisualBasic.Right(foundfile, Len(foundfile) - 12)
+                ' The characters removed are exactly the resolved "c:\ibcosppd\", and the 4 removed
+                ' next are ".ppd". For example, c:\ibcosppd\laser.ppd is listed as "laser".
+                newstr = Microsoft.VisualBasic.Right(foundfile, Len(foundfile) - Len(localpath("c:\ibcosppd\")))
                 newstr = Microsoft.VisualBasic.Left(newstr, Len(newstr) - 4)
                 SUPPPD.Items.Add(newstr)
             End If
@@ -230,8 +229,8 @@ Public Class NewPrinter
     End Function
 
     ''' <summary>
-    ''' Returns 1 if any octet is empty, non-numeric or out of range, and 0 otherwise. Octets 1, 2
-    ''' and 4 must be 1 to 254, and octet 3 may also be 0. CInt is reached only after IsNumeric
+    ''' Returns 1 if any octet is empty, non-numeric or out of range, and 0 otherwise. Octets 1 and
+    ''' 4 must be 1 to 254, and octets 2 and 3 may also be 0. CInt is reached only after IsNumeric
     ''' passes. The test icon is shown only for a valid address.
     ''' </summary>
     Public Function checkip()
@@ -248,7 +247,7 @@ Public Class NewPrinter
         If IsNumeric(IPNO2.Text) = False Or IPNO2.Text = "" Then
             ipfailed = 1
         Else
-            If CInt(IPNO2.Text) < 1 Or CInt(IPNO2.Text) > 254 Then
+            If CInt(IPNO2.Text) < 0 Or CInt(IPNO2.Text) > 254 Then
                 ipfailed = 1
             End If
         End If
@@ -327,16 +326,15 @@ Public Class NewPrinter
     Private Sub MP_REFLIST_Click(sender As System.Object, e As System.EventArgs) Handles MP_REFLIST.Click
         Dim newstr As String = ""
 
-        If UCase(Dir("c:\ibcosppd", vbDirectory)) <> UCase("IBCOSPPD") Then
-            MkDir("c:\ibcosppd")
+        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> UCase("IBCOSPPD") Then
+            MkDir(localpath("c:\ibcosppd"))
         End If
 
         SUPPPD.Items.Clear()
-        For Each foundfile As String In My.Computer.FileSystem.GetFiles("c:\ibcosppd\")
+        For Each foundfile As String In My.Computer.FileSystem.GetFiles(localpath("c:\ibcosppd\"))
             If Microsoft.VisualBasic.UCase(Microsoft.VisualBasic.Right(foundfile, 3)) = "PPD" Then
-                ' Same prefix and extension stripping as in setupscreen. The folder path and the
-                ' 12 must stay in step.
-                newstr = Microsoft.VisualBasic.Right(foundfile, Len(foundfile) - 12)
+                ' Same prefix and extension stripping as in setupscreen.
+                newstr = Microsoft.VisualBasic.Right(foundfile, Len(foundfile) - Len(localpath("c:\ibcosppd\")))
                 newstr = Microsoft.VisualBasic.Left(newstr, Len(newstr) - 4)
                 SUPPPD.Items.Add(newstr)
             End If
@@ -661,7 +659,7 @@ Public Class NewPrinter
                         End If
                         ' Dir returns the file name only if the file exists, and the comparison
                         ' ignores case.
-                        If UCase(SUPPPD.Text & ".ppd") <> UCase(Dir("c:\ibcosppd\" & SUPPPD.Text & ".ppd", vbNormal)) Then
+                        If UCase(SUPPPD.Text & ".ppd") <> UCase(Dir(localpath("c:\ibcosppd\") & SUPPPD.Text & ".ppd", vbNormal)) Then
                             MsgBox("Sorry, but the driver file specified cannot be found!", vbExclamation, "Missing PPD File")
                             SUPPPD.Focus()
                             Exit Sub
@@ -985,11 +983,11 @@ Public Class NewPrinter
     End Sub
 
     Private Sub MP_OPENDIR_Click(sender As System.Object, e As System.EventArgs) Handles MP_OPENDIR.Click
-        If UCase(Dir("c:\ibcosppd", vbDirectory)) <> UCase("IBCOSPPD") Then
-            MkDir("c:\ibcosppd")
+        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> UCase("IBCOSPPD") Then
+            MkDir(localpath("c:\ibcosppd"))
         End If
 
-        Process.Start("explorer.exe", "c:\ibcosppd\")
+        Process.Start("explorer.exe", localpath("c:\ibcosppd\"))
 
     End Sub
 

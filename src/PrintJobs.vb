@@ -117,7 +117,7 @@ Public Class PrintJobs
                         PanelText.Font = labelfont
                     Case 5  ' Button
                         buttoncop = 0
-                        For io = 1 To printjobclearcount
+                        For io As Integer = 1 To printjobclearcount
                             ' The match key uses the same format as the marking code, printer
                             ' number, hyphen, job ref: printer 3 with job 120 gives "3-120". Only
                             ' entries with status 1 count as marked.
