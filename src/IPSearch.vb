@@ -8,7 +8,7 @@ Public Class IPSearch
     ''' it.
     ''' </summary>
     Public Function setupscreen()
-        Dim source As Object
+        Dim source As Form
         Dim octets As String()
 
         If SourceForm.Text = "1" Then
@@ -16,10 +16,10 @@ Public Class IPSearch
         Else
             source = EditPrinter
         End If
-        If IsNumeric(source.IPNO1.Text) And IsNumeric(source.IPNO2.Text) And IsNumeric(source.IPNO3.Text) Then
-            lastip1.Text = source.IPNO1.Text
-            lastip2.Text = source.IPNO2.Text
-            lastip3.Text = source.IPNO3.Text
+        If IsNumeric(source.Controls("IPNO1").Text) And IsNumeric(source.Controls("IPNO2").Text) And IsNumeric(source.Controls("IPNO3").Text) Then
+            lastip1.Text = source.Controls("IPNO1").Text
+            lastip2.Text = source.Controls("IPNO2").Text
+            lastip3.Text = source.Controls("IPNO3").Text
         Else
             octets = Split(serverip, ".")
             lastip1.Text = octets(0)
