@@ -261,11 +261,17 @@ errorhandler:
             Refresh()
             '
             For ns = 1 To printjobclearcount
-                ' The list entry is quoted so spaces or quotes in it cannot split the command or
-                ' start another one.
-                printmessage = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/bin/cancel lpt" & CInt(PRNO1.Text) & "-" & ShellQuote(printjobclearlist(ns)) & "; sleep 1", 67)
-                updateserverlog("cancel lpt" & CStr(CInt(PRNO1.Text)) & "-" & printjobclearlist(ns))
+                ' Only entries marked DELETE (status 1) are cancelled; those switched back to KEEP
+                ' stay. The list entry is quoted so spaces or quotes in it cannot split the command
+                ' or start another one.
+                If printjobclearstatus(ns) = 1 Then
+                    printmessage = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/bin/cancel lpt" & CInt(PRNO1.Text) & "-" & ShellQuote(printjobclearlist(ns)) & "; sleep 1", 67)
+                    updateserverlog("cancel lpt" & CStr(CInt(PRNO1.Text)) & "-" & printjobclearlist(ns))
+                End If
             Next
+            ' The job list is read again, so the release below does not restart the jobs just
+            ' cancelled.
+            getprinterjobs(CInt(PRNO1.Text))
             '
             UseWaitCursor = False
             Cursor = Cursors.Default
