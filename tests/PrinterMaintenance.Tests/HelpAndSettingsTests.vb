@@ -17,8 +17,9 @@ Public Class HelpAndSettingsTests
                Assert.Equal("15", Forms.HelpScreen.HELPREF.Text)
                Raise(Forms.NewPrinter.ButtonClose, "Click")
                Forms.PrintJobs.Close()
-               Raise(Forms.HelpScreen.MP_Close, "Click")
-               Assert.True(Forms.HelpScreen.IsDisposed)
+               Dim help = Forms.HelpScreen
+               Raise(help.MP_Close, "Click")
+               Assert.True(help.IsDisposed)
            End Sub)
     End Sub
 
