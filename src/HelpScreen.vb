@@ -274,12 +274,12 @@ Public Class HelpScreen
     End Sub
 
     Private Sub MP_WebHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MP_WebHelp.Click
-        System.Diagnostics.Process.Start("http://www.helpvideos.example")
+        openweb("http://www.helpvideos.example")
     End Sub
 
     Private Sub WebLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebLabel.Click
 
-        System.Diagnostics.Process.Start("http://www.helpvideos.example")
+        openweb("http://www.helpvideos.example")
 
     End Sub
 

@@ -310,6 +310,14 @@ endofsub:
         Return Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/" & Left(winpath, 1) & Replace(Mid(winpath, 3), "\", "/")
     End Function
 
+    Public Sub openweb(ByVal address As String)
+        If Path.DirectorySeparatorChar = "\" Then
+            Process.Start(address)
+        Else
+            Process.Start("xdg-open", address)
+        End If
+    End Sub
+
     ''' <summary>
     ''' Only direct children of parent are searched, not controls nested inside them.
     ''' </summary>

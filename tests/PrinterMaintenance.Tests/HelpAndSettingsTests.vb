@@ -54,6 +54,19 @@ Public Class HelpAndSettingsTests
     End Sub
 
     <Fact>
+    Public Sub The_help_videos_link_hands_its_address_to_the_desktop_opener()
+        Dim record = RecordStub("xdg-open")
+        UI(Sub()
+               Dim help = Forms.HelpScreen
+               help.Show()
+               Raise(help.WebLabel, "Click")
+               PumpUntil(Function() IO.File.ReadAllText(record) <> "")
+               Raise(help.CloseLabel, "Click")
+           End Sub)
+        Assert.Equal("xdg-open: http://www.helpvideos.example", IO.File.ReadAllText(record).Trim())
+    End Sub
+
+    <Fact>
     Public Sub Settings_shows_the_stored_server_and_saves_by_logging_in_again()
         Login()
         UI(Sub()
