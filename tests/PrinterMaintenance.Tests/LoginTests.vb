@@ -77,6 +77,9 @@ Public Class LoginTests
             Login()
             UI(Sub()
                    Dim main = Forms.MainForm
+                   For Each button As Control In {main.MP_FirstPage, main.MP_PreviousPage, main.MP_NextPage, main.MP_LastPage, main.MP_RefreshList, main.MP_HELP, main.Button5Settings}
+                       Assert.True(main.ClientRectangle.Contains(button.Bounds), button.Name & " lies outside the window")
+                   Next
                    If listvw = "0" Then Raise(main.Button6PageListing, "Click")
                    Dim pages = Math.Ceiling(printercount / listlen)
                    Assert.True(pages > 1)
