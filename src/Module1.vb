@@ -310,6 +310,10 @@ endofsub:
         Return Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/" & Left(winpath, 1) & Replace(Mid(winpath, 3), "\", "/")
     End Function
 
+    ''' <summary>
+    ''' Opens a web address in the desktop's browser: by shell execute on Windows, through xdg-open
+    ''' elsewhere, where Mono's shell execute of an address fails.
+    ''' </summary>
     Public Sub openweb(ByVal address As String)
         If Path.DirectorySeparatorChar = "\" Then
             Process.Start(address)

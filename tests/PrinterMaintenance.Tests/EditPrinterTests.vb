@@ -90,10 +90,7 @@ Public Class EditPrinterTests
                    Assert.EndsWith("printer 932", np.COPYPR_DRI_L.Text)
                    np.PRNO1.Text = "933"
                    np.PRTYPE1.Text = "FORMS"
-                   np.IPNO1.Text = "127"
-                   np.IPNO2.Text = "0"
-                   np.IPNO3.Text = "0"
-                   np.IPNO4.Text = "9"
+                   FillIP(np, "9")
                    Raise(np.ButtonCreate, "Click")
                End Sub)
             Assert.Contains("device for lpt933: socket://127.0.0.9:9100", Queue(933))

@@ -1,13 +1,6 @@
 Imports System.IO
 
 Public Class NewPrinterTests
-    Private Sub FillIP(np As NewPrinter, last As String)
-        np.IPNO1.Text = "127"
-        np.IPNO2.Text = "0"
-        np.IPNO3.Text = "0"
-        np.IPNO4.Text = last
-    End Sub
-
     <Fact>
     Public Sub A_simple_nonpcl_printer_is_made_enabled_on_port_9100_and_listed_as_new()
         RemoveQueues(960)

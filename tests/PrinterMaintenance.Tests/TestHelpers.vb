@@ -98,6 +98,14 @@ Friend Module TestHelpers
         Return output
     End Function
 
+    ''' <summary>Fills NewPrinter's IP boxes with 127.0.0.last.</summary>
+    Public Sub FillIP(np As NewPrinter, last As String)
+        np.IPNO1.Text = "127"
+        np.IPNO2.Text = "0"
+        np.IPNO3.Text = "0"
+        np.IPNO4.Text = last
+    End Sub
+
     ''' <summary>Makes queue lptN on the server at a socket nobody listens on, forms with a PPD when asked.</summary>
     Public Sub MakeQueue(number As Integer, Optional address As String = "127.0.0.5", Optional forms As Boolean = False, Optional disabled As Boolean = False, Optional jobs As Integer = 0)
         Server("lpadmin -x lpt" & number & " 2>/dev/null; lpadmin -p lpt" & number & " -v socket://" & address & ":9100" & If(forms, " -P /usr/ibimg/ppd/pxlmono.ppd", "") & " -E")
