@@ -45,7 +45,7 @@ Public Class HelpScreen
         
         ' The index is rebuilt on every resize and every return to contents. Clearing first stops
         ' rows from piling up on top of each other.
-        IndexPanel.Controls.Clear()
+        clearcontrols(IndexPanel)
         IndexPanel.Refresh()
         IndexPanel.Width = 850 + helpwidthadj
         IndexPanel.Height = 522 + helpheightadj

@@ -47,7 +47,7 @@ Public Class IPSearch
         Dim iptext As PanelText
 
         network = CInt(lastip1.Text) & "." & CInt(lastip2.Text) & "." & CInt(lastip3.Text) & "."
-        PrinterPanel.Controls.Clear()
+        clearcontrols(PrinterPanel)
         For octet = 1 To 254
             address = network & octet
             users = ""

@@ -28,7 +28,7 @@ Public Class MainForm
         getprinterlist()
 
         'Remove all previous titles
-        TitlePanel.Controls.Clear()
+        clearcontrols(TitlePanel)
         TitlePanel.Refresh()
 
         'Build titles
@@ -124,7 +124,7 @@ Public Class MainForm
         Next
 
         'Remove all previous list postings
-        PrinterPanel.Controls.Clear()
+        clearcontrols(PrinterPanel)
         PrinterPanel.Refresh()
 
         'Set up main listing morphing
@@ -354,7 +354,7 @@ errorhandler:
         Dim networkflag As Integer = 0
 
         'Remove all previous list postings
-        PrinterPanel.Controls.Clear()
+        clearcontrols(PrinterPanel)
         PrinterPanel.Refresh()
         Dim ypos As Integer = 5
         Dim xpos As Integer = 5
@@ -584,7 +584,7 @@ errorhandler:
         getprinterjobs("")
 
         'Remove all previous titles
-        TitlePanel.Controls.Clear()
+        clearcontrols(TitlePanel)
         TitlePanel.Refresh()
 
         'Build titles
@@ -684,7 +684,7 @@ errorhandler:
         Next
 
         'Remove all previous list postings
-        PrinterPanel.Controls.Clear()
+        clearcontrols(PrinterPanel)
         PrinterPanel.Refresh()
 
         'Set up main listing morphing
@@ -890,7 +890,7 @@ errorhandler:
         Dim networkflag As Integer = 0
 
         'Remove all previous list postings
-        PrinterPanel.Controls.Clear()
+        clearcontrols(PrinterPanel)
         PrinterPanel.Refresh()
 
         'create titles

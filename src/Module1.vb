@@ -56,8 +56,8 @@ Module Module1
     ''' inet_addr turns a dotted IPv4 string into the integer form SendARP takes.
     ''' </summary>
     Private Declare Function inet_addr Lib "wsock32.dll" (ByVal s As String) As Integer
-    Private Declare Function SendARP Lib "iphlpapi.dll" (ByVal DestIP As Integer, ByVal SrcIP As Integer, ByRef pMACAddr As Integer, ByRef PhyAddrLen As Integer) As Integer
-    Private Declare Sub CopyMemory Lib "kernel32" Alias "RtlMoveMemory" (ByRef dst As Byte, ByRef src As Integer, ByVal bcount As Integer)
+    Private Declare Function SendARP Lib "iphlpapi.dll" (ByVal DestIP As Integer, ByVal SrcIP As Integer, ByRef pMACAddr As Long, ByRef PhyAddrLen As Integer) As Integer
+    Private Declare Sub CopyMemory Lib "kernel32" Alias "RtlMoveMemory" (ByRef dst As Byte, ByRef src As Long, ByVal bcount As Integer)
 
     'Check Functions
     Public scrsize As String
@@ -220,11 +220,11 @@ endofsub:
             targetloc = "/usr/ibdata/politmp/ibformstest.pdf"
             Dim s = New MemoryStream()
             client.DownloadFile(targetloc, s, Nothing)
-            Dim fs = New System.IO.FileStream(localpath("d:\file.pdf"), FileMode.Create, FileAccess.Write)
-            ' WriteTo copies the whole buffer whatever the stream position is, so no rewind is
-            ' needed after DownloadFile.
-            s.WriteTo(fs)
-            fs.Close()
+            Using fs = New System.IO.FileStream(localpath("d:\file.pdf"), FileMode.Create, FileAccess.Write)
+                ' WriteTo copies the whole buffer whatever the stream position is, so no rewind is
+                ' needed after DownloadFile.
+                s.WriteTo(fs)
+            End Using
             s.Close()
             client.Disconnect()
 
@@ -323,6 +323,17 @@ endofsub:
     End Sub
 
     ''' <summary>
+    ''' Empties parent as Controls.Clear does and disposes the controls taken out, so a list that
+    ''' is drawn again frees the window handles of its old rows.
+    ''' </summary>
+    Public Sub clearcontrols(ByVal parent As Control)
+        For Each c As Control In parent.Controls.Cast(Of Control)().ToArray()
+            c.Dispose()
+        Next
+        parent.Controls.Clear()
+    End Sub
+
+    ''' <summary>
     ''' Only direct children of parent are searched, not controls nested inside them.
     ''' </summary>
     Function CntrlExistsIn(ByVal ctrlName As String, ByVal parent As Control) As Boolean
@@ -342,7 +353,9 @@ endofsub:
     Public Function getmacaddress(passedIP As String)
         Dim macaddr(6) As Byte
         Dim le As Short
-        Dim macbuf, macnic As Integer
+        Dim macbuf As Integer
+        ' Eight bytes, so the six that SendARP writes fit.
+        Dim macnic As Long
         Dim macstring As String
 
 

@@ -170,6 +170,8 @@ Public Class PanelText
     End Sub
 
     Private Sub PanelText_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter
+        ' Only help index lines have highlights; printer and job rows end in row numbers.
+        If Microsoft.VisualBasic.Left(Me.Name, 12) <> "MP_HELPINDEX" Then Exit Sub
         Dim whichone As String = Microsoft.VisualBasic.Right(Me.Name, 3)
         For Each cc As Control In HelpScreen.IndexPanel.Controls
             ' The matching highlight is checked before the prefix test, so it stays visible while

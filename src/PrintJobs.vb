@@ -56,7 +56,7 @@ Public Class PrintJobs
         '
         getprinterjobs(CInt(PRNO1.Text))
 
-        PrinterPanel.Controls.Clear()
+        clearcontrols(PrinterPanel)
         PrinterPanel.Refresh()
 
         '
@@ -188,6 +188,8 @@ Public Class PrintJobs
         Return True
 
 errorhandler:
+        UseWaitCursor = False
+        Cursor = Cursors.Default
         updatesyslog("drawprintsubjobs", "ERROR " & Err.Number & " " & Err.Description)
         MsgBox("Sorry, but an error seems to have occured. I have logged it incase this is anything more than an isolated blip and you need someone to have a look at it." & vbNewLine & "Error details : " & Err.Number & " " & Err.Description, MsgBoxStyle.Exclamation, "Whoops! An Error Has Occurred.")
         ' The function returns True on the error path too, so its result never signals failure.
@@ -262,11 +264,12 @@ errorhandler:
             '
             For ns = 1 To printjobclearcount
                 ' Only entries marked DELETE (status 1) are cancelled; those switched back to KEEP
-                ' stay. The list entry is quoted so spaces or quotes in it cannot split the command
-                ' or start another one.
+                ' stay. An entry holds the printer number, a hyphen and the job ref, so the job is
+                ' named lptN- and the part after the hyphen. That part is quoted so spaces or
+                ' quotes in it cannot split the command or start another one.
                 If printjobclearstatus(ns) = 1 Then
-                    printmessage = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/bin/cancel lpt" & CInt(PRNO1.Text) & "-" & ShellQuote(printjobclearlist(ns)) & "; sleep 1", 67)
-                    updateserverlog("cancel lpt" & CStr(CInt(PRNO1.Text)) & "-" & printjobclearlist(ns))
+                    printmessage = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/bin/cancel lpt" & CInt(PRNO1.Text) & "-" & ShellQuote(Mid(printjobclearlist(ns), InStr(printjobclearlist(ns), "-") + 1)) & "; sleep 1", 67)
+                    updateserverlog("cancel lpt" & CStr(CInt(PRNO1.Text)) & "-" & Mid(printjobclearlist(ns), InStr(printjobclearlist(ns), "-") + 1))
                 End If
             Next
             ' The job list is read again, so the release below does not restart the jobs just

@@ -47,8 +47,10 @@ Public Class HelpAndSettingsTests
                Assert.Equal("18", help.HELPREF.Text)
                Raise(help.MP_NextHelp, "Click")
                Assert.Equal("0", help.HELPREF.Text)
+               Dim oldrow = index.Controls("MP_HELPINDEXTX001")
                help.Width = help.Width + 100
                Assert.Equal(950 + (help.Width - 100 - 892), index.Width)
+               Assert.True(oldrow.IsDisposed)
                Raise(help.CloseLabel, "Click")
            End Sub)
     End Sub

@@ -44,7 +44,9 @@ Public Class IPSearchTests
                    Raise(edit.MP_NEWIP, "Click")
                    Assert.Equal({"127", "0", "0"}, {Forms.IPSearch.lastip1.Text, Forms.IPSearch.lastip2.Text, Forms.IPSearch.lastip3.Text})
                    Forms.IPSearch.lastip3.Text = "1"
+                   Dim oldrow = Forms.IPSearch.PrinterPanel.Controls("IPL0012")
                    Raise(Forms.IPSearch.MP_REFLIST, "Click")
+                   Assert.True(oldrow.IsDisposed)
                    Assert.StartsWith("127.0.1.11 - free", Forms.IPSearch.PrinterPanel.Controls("IPL0011").Text)
                    Raise(Forms.IPSearch.ButtonClose, "Click")
                    Assert.True(edit.Visible)

@@ -76,7 +76,9 @@ Public Class PrintJobTests
                    Assert.Equal("DELETE", rows("PSS5002").Text)
                    Raise(rows("PSS5002"), "DoubleClick")
                    Assert.Equal({"DELETE", "KEEP"}, {rows("PSS5001").Text, rows("PSS5002").Text})
+                   Dim oldrow = rows("PSS5002")
                    Raise(manager.ButtonCreate, "Click")
+                   Assert.True(oldrow.IsDisposed)
                    Assert.Equal("OK", manager.PRNSTATUS.Text)
                    Assert.Equal("KEEP", manager.PrinterPanel.Controls("PSS5001").Text)
                    Assert.Null(manager.PrinterPanel.Controls("PSS5002"))
@@ -87,6 +89,7 @@ Public Class PrintJobTests
                    Assert.Equal("Print Job Maintenance", Forms.MainForm.MainLabel.Text)
                End Sub)
             Assert.Equal({"lpt954-" & kept}, JobIds(954))
+            Assert.Contains("cancel lpt954-" & gone & vbLf, Server("cat /usr/ibdata/politmp/zalvavanPOLI.log"))
             Assert.DoesNotContain("disabled", Queue(954))
         Finally
             RemoveQueues(954)
