@@ -363,9 +363,13 @@ Public Class NewPrinter
         maketype = 0
         failed = ""
         answer = ""
-        ' Indexes 0 to 999, where 1 marks a number already used on the server. Only indexes 1 to
-        ' 999 are filled.
-        ReDim freecount(999)
+        ' Indexes 0 to 1199, where 1 marks a number already used on the server. Indexes 1 to 999
+        ' are filled from the printer list. The AUTO rows look up to 200 past a base number, so
+        ' 1000 to 1199 are marked used, as printer numbers have three digits.
+        ReDim freecount(1199)
+        For counter = 1000 To 1199
+            freecount(counter) = 1
+        Next
         printerfree = 0
         retval = ""
         endmessage = ""
@@ -545,9 +549,9 @@ Public Class NewPrinter
                         Exit For
                     End If
                 Next
-                ' This fallback runs when no base number fits the pattern. These loops have no
-                ' Exit For, so each keeps the highest free number in its range rather than the
-                ' lowest.
+                ' This fallback runs when no base number fits the pattern. Each loop takes the
+                ' lowest free number above the one before, so the three rows get different free
+                ' numbers.
                 If printerfree = 0 Then
                     freemanno = 0
                     freeautono = 0
@@ -555,16 +559,19 @@ Public Class NewPrinter
                     For counter = 1 To 999
                         If freecount(counter) = 0 Then
                             freemanno = counter
+                            Exit For
                         End If
                     Next
                     For counter = freemanno + 1 To 999
                         If freecount(counter) = 0 Then
                             freeautono = counter
+                            Exit For
                         End If
                     Next
                     For counter = freeautono + 1 To 999
                         If freecount(counter) = 0 Then
                             freeauto2no = counter
+                            Exit For
                         End If
                     Next
                 End If
@@ -687,7 +694,7 @@ Public Class NewPrinter
                     End If
                 Else
                     copypprname = "lpt" & PRCOPYNO.Text & ".ppd"
-                    failed = sendsshcmd(serverip, serverport, serverpassword, "cp /etc/cups/ppd/" & copypprname & " /usr/ibdata/politmp/" & copypprname, 51)
+                    failed = sendsshcmd(serverip, serverport, serverpassword, "cp " & Chr(34) & "/etc/cups/ppd/" & shellsafe(copypprname) & Chr(34) & " " & Chr(34) & "/usr/ibdata/politmp/" & shellsafe(copypprname) & Chr(34), 51)
                 End If
             End If
 
@@ -752,11 +759,11 @@ Public Class NewPrinter
                     ' adds an interface script. FORMS adds a PPD and A4 page size.
                     Select Case lprintertype
                         Case "STD"
-                            failed = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/sbin/lpadmin -p lpt" & printerno & " -v socket://" & address & ":" & NETPORT.Text & lnetport & " -i /usr/ibcol/ibcospcl.lp -D " & Chr(34) & "FORMS " & lpdesc & Chr(34) & lploc & " -E", 52)
+                            failed = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/sbin/lpadmin -p lpt" & printerno & " -v socket://" & address & ":" & NETPORT.Text & lnetport & " -i /usr/ibcol/ibcospcl.lp -D " & Chr(34) & lpdesc & Chr(34) & lploc & " -E", 52)
 
                         Case "NONPCL"
 
-                            failed = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/sbin/lpadmin -p lpt" & printerno & " -v socket://" & address & ":" & NETPORT.Text & lnetport & " -D " & Chr(34) & "FORMS " & lpdesc & Chr(34) & lploc & " -E", 53)
+                            failed = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/sbin/lpadmin -p lpt" & printerno & " -v socket://" & address & ":" & NETPORT.Text & lnetport & " -D " & Chr(34) & lpdesc & Chr(34) & lploc & " -E", 53)
 
                         Case "FORMS"
 

@@ -58,6 +58,30 @@ Public Class NewPrinterTests
     End Sub
 
     <Fact>
+    Public Sub Auto_numbers_with_no_fitting_base_near_the_top_take_the_next_free_numbers()
+        Login()
+        Dim titles = UI(Sub()
+                            Raise(Forms.MainForm.Button4PrintNewAdv, "Click")
+                            ' The printer list as getprinterlist leaves it for a server using 1 to 950.
+                            printercount = 950
+                            For n = 1 To 950
+                                printerlistno(n) = Format(n, "000")
+                            Next
+                            Dim np = Forms.NewPrinter
+                            np.PRNO1.Text = "AUTO"
+                            np.PRNO2.Text = "AUTO"
+                            np.PRNO3.Text = "N/A"
+                            np.PRTYPE1.Text = "NONPCL"
+                            np.PRTYPE2.Text = "FORMS"
+                            FillIP(np, "0")
+                            Raise(np.ButtonCreate, "Click")
+                            Assert.Equal({"951", "952"}, {np.PRNO1.Text, np.PRNO2.Text})
+                            Raise(np.ButtonClose, "Click")
+                        End Sub)
+        Assert.Equal({"Invalid IP"}, titles)
+    End Sub
+
+    <Fact>
     Public Sub A_supplier_driver_is_listed_uploaded_and_used()
         Dim folder = localpath("c:\ibcosppd\")
         Directory.CreateDirectory(folder)
