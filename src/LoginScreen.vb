@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Security.Cryptography
 Public Class LoginScreen
     Function dologin()
         Dim qappname As String
@@ -74,7 +75,8 @@ Public Class LoginScreen
         End If
         serverpassword = RPASS.Text
         If SAVEPASS.Checked = True Then
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\ZalvavanPrintV1", "password", serverpassword)
+            ' The password is kept encrypted for this Windows user (DPAPI), not as plain text.
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\ZalvavanPrintV1", "password", Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(serverpassword), Nothing, DataProtectionScope.CurrentUser)))
         Else
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\ZalvavanPrintV1", "password", "")
         End If
@@ -85,12 +87,12 @@ Public Class LoginScreen
         Me.UseWaitCursor = True
         Cursor = Cursors.WaitCursor
         Me.Refresh()
-        qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibdata | grep ppd", 19)
+        qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg | grep ppd", 19)
         If qappname = "" Then
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr | grep ibdata", 20)
+            qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr | grep ibimg", 20)
             If qappname = "" Then
-                qappname = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibdata", 21)
-                qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibdata", 22)
+                qappname = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibimg", 21)
+                qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg", 22)
             End If
             qappname = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibimg/ppd", 23)
             qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg/ppd", 24)
@@ -174,7 +176,13 @@ Public Class LoginScreen
                     RPASS.Text = ""
                 Else
                     res1 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\ZalvavanPrintV1", "password", Nothing)
-                    RPASS.Text = res1
+                    ' A value that does not decrypt for this user, such as a password saved as
+                    ' plain text by an earlier version, leaves the box empty.
+                    Try
+                        RPASS.Text = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(res1), Nothing, DataProtectionScope.CurrentUser))
+                    Catch ex As Exception
+                        RPASS.Text = ""
+                    End Try
                 End If
             Else
                 RPASS.Text = ""
@@ -237,7 +245,7 @@ Public Class LoginScreen
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        commerror = 0
+        ' commerror still holds the result of the login's last SSH command.
         ProgressBar1.Value = ProgressBar1.Value + 10
         If ProgressBar1.Value > 50 Then
             Timer1.Enabled = False
@@ -252,6 +260,7 @@ Public Class LoginScreen
             MainForm.drawprinterlist()
         End If
         If commerror = 1 Then
+            Timer1.Enabled = False
             MsgBox("Sorry, but there is an issue connecting on the details provided. Please check and retry.", MsgBoxStyle.Exclamation, "Unable To Connect")
             MP_FINDPORT.Visible = True
             WaitLabel.Visible = False
@@ -425,11 +434,11 @@ Public Class LoginScreen
             Else
                 MsgBox("Sorry, but on that IP / Password it was not possible to establish an SSH connection on any of the normal ports! Please check the details and the log a call with Zalvavan Support if unable to proceed!", MsgBoxStyle.Critical, "Unable To Find SSH Port")
             End If
-            WaitLabel.Visible = False
-            ProgressBar1.Visible = False
-            ProgressBar1.Value = 0
-            WaitLabel.Text = "Please wait, loading system standard data."
         End If
+        WaitLabel.Visible = False
+        ProgressBar1.Visible = False
+        ProgressBar1.Value = 0
+        WaitLabel.Text = "Please wait, loading system standard data."
     End Sub
 
     Private Sub RPASS_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RPASS.KeyPress

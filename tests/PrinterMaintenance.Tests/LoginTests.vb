@@ -5,12 +5,21 @@ Public Class LoginTests
     Private Const SettingsKey As String = "HKEY_CURRENT_USER\Software\ZalvavanPrintV1"
 
     <Fact>
-    Public Sub Login_stores_the_server_and_counts_the_seeded_drivers()
+    Public Sub Login_stores_the_server_and_the_password_encrypted_and_counts_the_seeded_drivers()
+        UI(Sub() Forms.LoginScreen.SAVEPASS.Checked = True)
         Assert.Empty(Login())
         Assert.Equal(2, ppdcount)
         Assert.Equal("127.0.0.1", Registry.GetValue(SettingsKey, "serverip", Nothing))
         Assert.Equal("2476", Registry.GetValue(SettingsKey, "serverport", Nothing))
-        UI(Sub() Assert.True(Forms.MainForm.Visible))
+        Assert.DoesNotContain(ServerPassword, CStr(Registry.GetValue(SettingsKey, "password", Nothing)))
+        UI(Sub()
+               Assert.True(Forms.MainForm.Visible)
+               Using nextstart As New LoginScreen()
+                   nextstart.Show()
+                   Assert.Equal(ServerPassword, nextstart.RPASS.Text)
+               End Using
+               Forms.LoginScreen.SAVEPASS.Checked = False
+           End Sub)
     End Sub
 
     <Fact>
@@ -24,6 +33,7 @@ Public Class LoginTests
         Dim titles = Login(password:="wrong")
         Assert.Equal(1, commerror)
         Assert.Contains("Unable To Connect", titles)
+        UI(Sub() Assert.True(Forms.LoginScreen.Visible))
         Assert.Empty(Login())
     End Sub
 
@@ -44,6 +54,10 @@ Public Class LoginTests
                    Assert.Equal("No", Cell(panel, "PRL5", "902").Text)
                    Assert.Equal("Disabled", Cell(panel, "PRL6", "902").Text)
                    Assert.Equal(Color.LightCoral, Cell(panel, "PRL1", "902").BackColor)
+                   Dim oldrow = Cell(panel, "PRL1", "901")
+                   Dim oldtitle = Forms.MainForm.TitlePanel.Controls(0)
+                   Raise(Forms.MainForm.MP_RefreshList, "Click")
+                   Assert.True(oldrow.IsDisposed AndAlso oldtitle.IsDisposed)
                End Sub)
         Finally
             RemoveQueues(901, 902)
@@ -116,6 +130,9 @@ Public Class LoginTests
                    Assert.Equal(fields(3), Cell(panel, "PJL5", "905").Text)
                    Assert.Equal(Format(CInt(fields(5)), "00") & "-" & fields(4) & "-" & fields(7).Trim(), Cell(panel, "PJL6", "905").Text)
                    Assert.Equal(Left(fields(6), 5), Cell(panel, "PJL7", "905").Text)
+                   Dim oldrow = Cell(panel, "PJL2", "905")
+                   Raise(Forms.MainForm.Button2PrintJobs, "Click")
+                   Assert.True(oldrow.IsDisposed)
                End Sub)
         Finally
             RemoveQueues(905)
