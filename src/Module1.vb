@@ -1,12 +1,6 @@
-Imports System.Net.Sockets
-Imports System.Net.WebClient
-Imports System.Runtime.InteropServices
 Imports System.IO
 Imports System.Net
-Imports System.Security.Cryptography
-Imports System.Linq
 
-Imports Renci.SshNet.SftpClient
 Imports Renci.SshNet
 
 
@@ -141,7 +135,7 @@ endofsub:
                     ' count, so a file of 2 GB or more fails the conversion and ends in the error
                     ' handler.
                     s.SetLength(f.Length)
-                    f.Read(s.GetBuffer, 0, Fix(f.Length))
+                    f.Read(s.GetBuffer, 0, f.Length)
                 End Using
                 client.UploadFile(s, targetloc)
                 s.Close()
@@ -181,7 +175,7 @@ endofsub:
             Using s = New MemoryStream()
                 Using f = File.OpenRead(sourceloc & filenam)
                     s.SetLength(f.Length)
-                    f.Read(s.GetBuffer, 0, Fix(f.Length))
+                    f.Read(s.GetBuffer, 0, f.Length)
                 End Using
                 client.UploadFile(s, targetloc)
                 s.Close()
@@ -252,25 +246,25 @@ endofsub:
         Next
     End Function
     Public Function updateserverlog(ByVal logstring As String)
-        Dim strDecimalLine, pathstrLocation, logstring1, logstring2, allstring As String
-        strDecimalLine = ""
-        pathstrLocation = ""
+        Dim separatorline, dateline, logstring1, logstring2, allstring As String
+        separatorline = ""
+        dateline = ""
         logstring1 = ""
         allstring = ""
         logstring2 = ""
-        strDecimalLine = "#############################################################"
-        pathstrLocation = "Date : " & Format(DateTime.Now, "dd-MMM-yyyy HH:mm")
+        separatorline = "#############################################################"
+        dateline = "Date : " & Format(DateTime.Now, "dd-MMM-yyyy HH:mm")
         logstring1 = "User IP : " & GetIPv4Address() & " PC Name :" & Dns.GetHostName()
 
         ' The block is wrapped in single quotes so the shell passes it to echo as one literal
         ' argument, and each Chr(10) becomes a real line break in the server log. Each quote
         ' inside logstring becomes '\'', which closes the quote, adds an escaped quote and reopens
         ' it.
-        allstring = "'" + strDecimalLine + Chr(10) _
-            + pathstrLocation + Chr(10) _
+        allstring = "'" + separatorline + Chr(10) _
+            + dateline + Chr(10) _
             + logstring1 + Chr(10) _
             + "Details : " + Chr(10) + Chr(10) + Replace(logstring, "'", "'\''") + Chr(10) _
-            + strDecimalLine + Chr(10) + "'"
+            + separatorline + Chr(10) + "'"
 
 
         logstring2 = sendsshcmd(serverip, serverport, serverpassword, "echo " & allstring & " >>/usr/ibdata/politmp/zalvavanPOLI.log", 41)
@@ -543,14 +537,14 @@ endofsub:
         Dim serverout As String
         Dim printjobs(), printjobdets() As String
         Dim printjobno As String
-        Dim printjdetlength, printjobmon, mmmm As Integer
+        Dim printjdetno, printjobmon, fieldno As Integer
 
         On Error GoTo endofsub
 
 
         serverout = ""
         printjobno = ""
-        mmmm = 0
+        fieldno = 0
         printjobmon = 0
 
         printerjobcount = 0
@@ -587,62 +581,62 @@ endofsub:
         Array.Sort(printerjoblist)
         For jobstlcount = 1 To printerjobcount
             printjobprinter(jobstlcount) = Left(printerjoblist(jobstlcount), 3)
-            ' Runs of spaces produce empty tokens. The <> "" test skips them, so mmmm counts only
+            ' Runs of spaces produce empty tokens. The <> "" test skips them, so fieldno counts only
             ' non-empty fields.
             printjobdets = Split(printerjoblist(jobstlcount), " ", , CompareMethod.Text)
 
-            mmmm = 0
+            fieldno = 0
             'Check for date/times in format of printer time and not standard linux time (BST/GMT)
             If Right(printerjoblist(jobstlcount), 3) = "BST" Or Right(printerjoblist(jobstlcount), 3) = "GMT" Then
-                For printjdetlength = 0 To printjobdets.Length - 1
-                    If printjobdets(printjdetlength) <> "" Then
-                        mmmm = mmmm + 1
-                        Select Case mmmm
+                For printjdetno = 0 To printjobdets.Length - 1
+                    If printjobdets(printjdetno) <> "" Then
+                        fieldno = fieldno + 1
+                        Select Case fieldno
                             Case 1
                                 ' The reference is the text after the first dash, so
                                 ' "012lpt12-345" gives "345".
-                                printjobref(jobstlcount) = Right(printjobdets(printjdetlength), Len(printjobdets(printjdetlength)) - InStr(printjobdets(printjdetlength), "-"))
+                                printjobref(jobstlcount) = Right(printjobdets(printjdetno), Len(printjobdets(printjdetno)) - InStr(printjobdets(printjdetno), "-"))
                             Case 2
-                                printjobowner(jobstlcount) = printjobdets(printjdetlength)
+                                printjobowner(jobstlcount) = printjobdets(printjdetno)
                             Case 3
-                                printjobsize(jobstlcount) = printjobdets(printjdetlength)
+                                printjobsize(jobstlcount) = printjobdets(printjdetno)
                             Case 4
-                                printjobweekday(jobstlcount) = printjobdets(printjdetlength)
+                                printjobweekday(jobstlcount) = printjobdets(printjdetno)
                             Case 6
-                                printjobmonth(jobstlcount) = printjobdets(printjdetlength)
+                                printjobmonth(jobstlcount) = printjobdets(printjdetno)
                             Case 5
-                                printjobday(jobstlcount) = printjobdets(printjdetlength)
+                                printjobday(jobstlcount) = printjobdets(printjdetno)
                             Case 8
-                                printjobtime(jobstlcount) = printjobdets(printjdetlength)
+                                printjobtime(jobstlcount) = printjobdets(printjdetno)
                             Case 7
-                                printjobyear(jobstlcount) = printjobdets(printjdetlength)
+                                printjobyear(jobstlcount) = printjobdets(printjdetno)
                         End Select
                     End If
-                Next printjdetlength
+                Next printjdetno
             Else
-                For printjdetlength = 0 To printjobdets.Length - 1
-                    If printjobdets(printjdetlength) <> "" Then
-                        mmmm = mmmm + 1
-                        Select Case mmmm
+                For printjdetno = 0 To printjobdets.Length - 1
+                    If printjobdets(printjdetno) <> "" Then
+                        fieldno = fieldno + 1
+                        Select Case fieldno
                             Case 1
-                                printjobref(jobstlcount) = Right(printjobdets(printjdetlength), Len(printjobdets(printjdetlength)) - InStr(printjobdets(printjdetlength), "-"))
+                                printjobref(jobstlcount) = Right(printjobdets(printjdetno), Len(printjobdets(printjdetno)) - InStr(printjobdets(printjdetno), "-"))
                             Case 2
-                                printjobowner(jobstlcount) = printjobdets(printjdetlength)
+                                printjobowner(jobstlcount) = printjobdets(printjdetno)
                             Case 3
-                                printjobsize(jobstlcount) = printjobdets(printjdetlength)
+                                printjobsize(jobstlcount) = printjobdets(printjdetno)
                             Case 4
-                                printjobweekday(jobstlcount) = printjobdets(printjdetlength)
+                                printjobweekday(jobstlcount) = printjobdets(printjdetno)
                             Case 5
-                                printjobmonth(jobstlcount) = printjobdets(printjdetlength)
+                                printjobmonth(jobstlcount) = printjobdets(printjdetno)
                             Case 6
-                                printjobday(jobstlcount) = printjobdets(printjdetlength)
+                                printjobday(jobstlcount) = printjobdets(printjdetno)
                             Case 7
-                                printjobtime(jobstlcount) = printjobdets(printjdetlength)
+                                printjobtime(jobstlcount) = printjobdets(printjdetno)
                             Case 8
-                                printjobyear(jobstlcount) = printjobdets(printjdetlength)
+                                printjobyear(jobstlcount) = printjobdets(printjdetno)
                         End Select
                     End If
-                Next printjdetlength
+                Next printjdetno
             End If
             ' Month names other than the twelve English three-letter abbreviations leave the month
             ' at 1.
