@@ -2,12 +2,10 @@ Imports System.IO
 Imports System.Security.Cryptography
 Public Class LoginScreen
     Function dologin()
-        Dim qappname As String
-        Dim qappip As String
+        Dim cmdresult As String
         Dim inparr As String()
 
-        qappname = ""
-        qappip = ""
+        cmdresult = ""
         If IsNumeric(IPNO1.Text) = 0 Then
             MsgBox("Sorry, but this is not a valid entry for part of an IP address!", MsgBoxStyle.Exclamation, "Invalid Server IP")
             IPNO1.Focus()
@@ -37,13 +35,13 @@ Public Class LoginScreen
             ProgressBar1.Visible = True
             Me.Refresh()
             ProgressBar1.Value = 33
-            qappname = sendsshcmd(serverip, "22", RPASS.Text, "l", 39)
+            cmdresult = sendsshcmd(serverip, "22", RPASS.Text, "l", 39)
             If commerror = 0 Then
                 SSHPNO.Text = "22"
             Else
                 ProgressBar1.Value = 66
 
-                qappname = sendsshcmd(serverip, "2476", RPASS.Text, "l", 40)
+                cmdresult = sendsshcmd(serverip, "2476", RPASS.Text, "l", 40)
                 ProgressBar1.Value = 100
                 If commerror = 0 Then
                     SSHPNO.Text = "2476"
@@ -87,47 +85,47 @@ Public Class LoginScreen
         Me.UseWaitCursor = True
         Cursor = Cursors.WaitCursor
         Me.Refresh()
-        qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg | grep ppd", 19)
-        If qappname = "" Then
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr | grep ibimg", 20)
-            If qappname = "" Then
-                qappname = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibimg", 21)
-                qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg", 22)
+        cmdresult = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg | grep ppd", 19)
+        If cmdresult = "" Then
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr | grep ibimg", 20)
+            If cmdresult = "" Then
+                cmdresult = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibimg", 21)
+                cmdresult = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg", 22)
             End If
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibimg/ppd", 23)
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg/ppd", 24)
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibimg/ppd", 23)
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg/ppd", 24)
         End If
-        qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibdata | grep politmp", 25)
-        If qappname = "" Then
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr | grep ibdata", 26)
-            If qappname = "" Then
-                qappname = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibdata", 27)
-                qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibdata", 28)
+        cmdresult = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibdata | grep politmp", 25)
+        If cmdresult = "" Then
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr | grep ibdata", 26)
+            If cmdresult = "" Then
+                cmdresult = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibdata", 27)
+                cmdresult = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibdata", 28)
             End If
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibdata/politmp", 29)
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibdata/politmp", 30)
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "mkdir /usr/ibdata/politmp", 29)
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibdata/politmp", 30)
         End If
         ProgressBar1.Value = 10
-        qappname = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; ls -1 --color=never | grep ppd | grep -v tgz", 31)
-        If qappname = "" Then
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; wget -c http://cdn.printerfiles.example/ppd/ibcosppd.tgz", 32)
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; tar xvf ibcosppd.tgz", 33)
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; rm ibcosppd.tgz", 34)
+        cmdresult = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; ls -1 --color=never | grep ppd | grep -v tgz", 31)
+        If cmdresult = "" Then
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; wget -c http://cdn.printerfiles.example/ppd/ibcosppd.tgz", 32)
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; tar xvf ibcosppd.tgz", 33)
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; rm ibcosppd.tgz", 34)
         End If
         ProgressBar1.Value = 20
-        qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg/ppd | grep ibformstest.pdf", 35)
-        If qappname = "" Then
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; wget -c http://cdn.printerfiles.example/ppd/ibformstest.pdf", 36)
-            qappname = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg/ppd/ibformstest.pdf", 37)
+        cmdresult = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg/ppd | grep ibformstest.pdf", 35)
+        If cmdresult = "" Then
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "cd /usr/ibimg/ppd; wget -c http://cdn.printerfiles.example/ppd/ibformstest.pdf", 36)
+            cmdresult = sendsshcmd(serverip, serverport, serverpassword, "chmod 777 /usr/ibimg/ppd/ibformstest.pdf", 37)
         End If
         ProgressBar1.Value = 30
         If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> "IBCOSPPD" Then
             MkDir(localpath("c:\ibcosppd"))
         End If
-        qappname = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg/ppd", 38)
+        cmdresult = sendsshcmd(serverip, serverport, serverpassword, "ls -1 --color=never /usr/ibimg/ppd", 38)
         ppdcount = 0
-        If qappname <> "" Then
-            inparr = Split(qappname, vbLf)
+        If cmdresult <> "" Then
+            inparr = Split(cmdresult, vbLf)
             For cnt = 0 To inparr.Length - 1
                 If inparr(cnt) <> "" Then
                     If Microsoft.VisualBasic.Right(inparr(cnt), 3) = "ppd" Then
@@ -384,12 +382,12 @@ Public Class LoginScreen
     End Sub
 
     Private Sub MP_FINDPORT_Click(sender As Object, e As EventArgs) Handles MP_FINDPORT.Click
-        Dim thres As String
+        Dim cmdresult As String
         Dim tipserver As String
         Dim inpnum As Integer
         tipserver = ""
 
-        thres = ""
+        cmdresult = ""
         inpnum = 0
         If IsNumeric(IPNO1.Text) = 0 Then
             inpnum = 1
@@ -422,12 +420,12 @@ Public Class LoginScreen
         ProgressBar1.Visible = True
         Me.Refresh()
         ProgressBar1.Value = 33
-        thres = sendsshcmd(tipserver, "22", RPASS.Text, "l", 39)
+        cmdresult = sendsshcmd(tipserver, "22", RPASS.Text, "l", 39)
         If commerror = 0 Then
             SSHPNO.Text = "22"
         Else
             ProgressBar1.Value = 66
-            thres = sendsshcmd(tipserver, "2476", RPASS.Text, "l", 40)
+            cmdresult = sendsshcmd(tipserver, "2476", RPASS.Text, "l", 40)
             ProgressBar1.Value = 100
             If commerror = 0 Then
                 SSHPNO.Text = "2476"
