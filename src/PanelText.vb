@@ -25,9 +25,9 @@ Public Class PanelText
     End Sub
 
     Private Sub PanelText_DoubleClick(sender As Object, e As EventArgs) Handles Me.DoubleClick
-        Dim holdresult As String = ""
+        Dim holdresult As MsgBoxResult
         Dim outcome As Integer = 0
-        Dim holdRef As String = ""
+        Dim cmdresult As String = ""
 
 
         ' "PJL1" is tested before the shorter "PJL" prefix; if the order were swapped, PJL1
@@ -62,22 +62,21 @@ Public Class PanelText
                 ' lpadmin -E enables the queue and lets it accept jobs; CUPS is then restarted
                 ' after a two-second pause. The queue name is "lpt" plus the printer number, e.g.
                 ' 12 gives lpt12.
-                holdRef = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/sbin/lpadmin -p lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " -E ; sleep 2 ; rccups restart", 63)
-                updateserverlog("sudo /usr/sbin/lpadmin -p lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " -E ; sleep 2 ; rccups restart" & " - " & holdRef & " / " & commerror)
+                cmdresult = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/sbin/lpadmin -p lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " -E ; sleep 2 ; rccups restart", 63)
+                updateserverlog("sudo /usr/sbin/lpadmin -p lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " -E ; sleep 2 ; rccups restart" & " - " & cmdresult & " / " & commerror)
                 ' Redrawn so the Disabled text reflects the server state after the attempt.
                 MainForm.drawprinterlist()
                 MainForm.UseWaitCursor = False
                 MainForm.Cursor = Cursors.Default
                 MainForm.Refresh()
                 holdresult = MsgBox("An attempt has been made to re-enable printer number " & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & ". Would you like to send a test print?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Printers Enabled")
-                ' 6 is the Yes result of MsgBox.
-                If holdresult = 6 Then
+                If holdresult = MsgBoxResult.Yes Then
                     ' Printers flagged in printerlistforms get the forms test PDF; all others get
                     ' the plain file.
                     If printerlistforms(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))) = True Then
-                        holdRef = sendsshcmd(serverip, serverport, serverpassword, "/usr/bin/lp -d lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " /usr/ibimg/ppd/ibformstest.pdf", 64)
+                        cmdresult = sendsshcmd(serverip, serverport, serverpassword, "/usr/bin/lp -d lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " /usr/ibimg/ppd/ibformstest.pdf", 64)
                     Else
-                        holdRef = sendsshcmd(serverip, serverport, serverpassword, "/usr/bin/lp -d lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " /usr/ibcol/eng/pooh", 65)
+                        cmdresult = sendsshcmd(serverip, serverport, serverpassword, "/usr/bin/lp -d lpt" & CInt(printerlistno(CInt(Microsoft.VisualBasic.Right(Me.Name, 3)))) & " /usr/ibcol/eng/pooh", 65)
                     End If
                 End If
             End If
@@ -93,20 +92,20 @@ Public Class PanelText
             'Print queue - single line, select to delete
             If subopen = 1 Then Exit Sub
             holdresult = MsgBox("Are you sure you would like to delete this print job from the queue of printer " & printjobprinter(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))) & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm Print Deletion")
-            If holdresult = 6 Then
+            If holdresult = MsgBoxResult.Yes Then
                 Me.UseWaitCursor = True
                 Me.Cursor = Cursors.WaitCursor
                 Me.Refresh()
                 ' Single quotes are removed from both parts so they cannot end the quoted job name
                 ' early.
-                holdRef = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/bin/cancel 'lpt" & Replace(printjobprinter(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "-" & Replace(printjobref(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "'; sleep 1", 66)
-                updateserverlog("sudo /usr/bin/cancel 'lpt" & Replace(printjobprinter(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "-" & Replace(printjobref(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "'; sleep 1" & " - " & holdRef & " / " & commerror)
+                cmdresult = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/bin/cancel 'lpt" & Replace(printjobprinter(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "-" & Replace(printjobref(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "'; sleep 1", 66)
+                updateserverlog("sudo /usr/bin/cancel 'lpt" & Replace(printjobprinter(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "-" & Replace(printjobref(CInt(Microsoft.VisualBasic.Right(Me.Name, 3))), "'", "") & "'; sleep 1" & " - " & cmdresult & " / " & commerror)
                 Me.UseWaitCursor = False
                 Me.Cursor = Cursors.Default
                 MainForm.drawprintjobs()
             End If
         ElseIf Microsoft.VisualBasic.Left(Me.Name, 4) = "PSS5" Then
-            'Scheduled CleanerSelects jobs to delete
+            'Job manager - select jobs to delete
             outcome = 0
             ' The key is the printer number, a dash and the job ref; a matching entry is toggled
             ' rather than added again.
@@ -145,7 +144,7 @@ Public Class PanelText
                 holdresult = MsgBox("This IP address has been registered as in use. Are you sure that this is your printer IP and you want to select it?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm IP")
                 ' Only in-use addresses, IPL1 lines, need confirmation; answering No leaves both
                 ' printer forms unchanged.
-                If holdresult <> 6 Then Exit Sub
+                If holdresult <> MsgBoxResult.Yes Then Exit Sub
             End If
             If IPSearch.SourceForm.Text = "1" Then
                 'Coming from new printer
