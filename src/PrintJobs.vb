@@ -20,15 +20,12 @@ Public Class PrintJobs
                 Exit For
             End If
         Next
-        '
         MP_HELP.Cursor = Cursors.Hand
         MP_DELALL.Cursor = Cursors.Hand
         MP_REFLIST.Cursor = Cursors.Hand
 
 
-        '
         drawprintsubjobs()
-        '
         Return True
 
     End Function
@@ -40,151 +37,126 @@ Public Class PrintJobs
 
         Dim labelfont As New Font("Sans Serif", 9, FontStyle.Bold)
         Dim labelfontstandard As New Font("Sans Serif", 9, FontStyle.Regular)
-        '
-        Dim labelfontS As New Font("Sans Serif", 8, FontStyle.Bold)
-        Dim labelfontstandardS As New Font("Sans Serif", 8, FontStyle.Regular)
 
-        '
-        Dim PanelText As PanelText
-        '
-        Dim buttoncop As Integer = 0
-        '
+        Dim listtext As PanelText
+        Dim jobmarked As Integer = 0
         UseWaitCursor = True
         Cursor = Cursors.WaitCursor
-        '
         Refresh()
-        '
         getprinterjobs(CInt(PRNO1.Text))
 
         clearcontrols(PrinterPanel)
         PrinterPanel.Refresh()
 
-        '
 
         Dim leftpos As Integer = 5
         Dim toppos As Integer = 5
-        '
         For ns = 1 To printerjobcount
-            '
             leftpos = 5
-            '
             For cs = 1 To 5
                 ' The cell name is "PSS", the column number and a three-digit row, so column 2 of
                 ' row 7 is "PSS2007".
-                PanelText = New PanelText("PSS" & CStr(cs) & Format(ns, "000"))
-                '
-                PanelText.BorderStyle = BorderStyle.FixedSingle
-                PanelText.Height = 25
-                PanelText.Top = toppos
-                PanelText.Left = leftpos
-                '
-                PanelText.Visible = True
-                '
+                listtext = New PanelText("PSS" & cs & Format(ns, "000"))
+                listtext.BorderStyle = BorderStyle.FixedSingle
+                listtext.Height = 25
+                listtext.Top = toppos
+                listtext.Left = leftpos
+                listtext.Visible = True
                 Select Case cs
                     Case 1
-                        PanelText.Text = printjobref(ns)
-                        PanelText.Width = 60
-                        PanelText.ForeColor = Color.Green
-                        PanelText.BackColor = Color.LightGray
-                        PanelText.TextAlign = ContentAlignment.MiddleCenter
-                        PanelText.Font = labelfontstandard
+                        listtext.Text = printjobref(ns)
+                        listtext.Width = 60
+                        listtext.ForeColor = Color.Green
+                        listtext.BackColor = Color.LightGray
+                        listtext.TextAlign = ContentAlignment.MiddleCenter
+                        listtext.Font = labelfontstandard
                     Case 2
-                        PanelText.Text = printjobowner(ns)
-                        PanelText.BackColor = Color.LightBlue
-                        PanelText.Width = 60
-                        PanelText.ForeColor = Color.Black
-                        PanelText.TextAlign = ContentAlignment.MiddleCenter
-                        PanelText.Font = labelfontstandard
+                        listtext.Text = printjobowner(ns)
+                        listtext.BackColor = Color.LightBlue
+                        listtext.Width = 60
+                        listtext.ForeColor = Color.Black
+                        listtext.TextAlign = ContentAlignment.MiddleCenter
+                        listtext.Font = labelfontstandard
                     Case 3
-                        PanelText.Text = printjobsize(ns)
-                        PanelText.BackColor = Color.LightBlue
-                        PanelText.Width = 60
-                        PanelText.ForeColor = Color.Black
-                        PanelText.TextAlign = ContentAlignment.MiddleRight
-                        PanelText.Font = labelfontstandard
+                        listtext.Text = printjobsize(ns)
+                        listtext.BackColor = Color.LightBlue
+                        listtext.Width = 60
+                        listtext.ForeColor = Color.Black
+                        listtext.TextAlign = ContentAlignment.MiddleRight
+                        listtext.Font = labelfontstandard
                     Case 4
                         ' The day is padded to two digits, so 5 shows as "05". A non-numeric day
                         ' goes to the error handler.
-                        PanelText.Text = printjobweekday(ns) & " " & Format(CInt(printjobday(ns)), "00") & "-" & printjobmonth(ns) & "-" & printjobyear(ns)
+                        listtext.Text = printjobweekday(ns) & " " & Format(CInt(printjobday(ns)), "00") & "-" & printjobmonth(ns) & "-" & printjobyear(ns)
                         If printjoboverdue(ns) = 1 Then
-                            PanelText.BackColor = Color.LightCoral
+                            listtext.BackColor = Color.LightCoral
                         Else
-                            PanelText.BackColor = Color.PaleGreen
+                            listtext.BackColor = Color.PaleGreen
                         End If
-                        PanelText.Width = 145
-                        PanelText.ForeColor = Color.Black
-                        PanelText.TextAlign = ContentAlignment.MiddleCenter
-                        PanelText.Font = labelfont
+                        listtext.Width = 145
+                        listtext.ForeColor = Color.Black
+                        listtext.TextAlign = ContentAlignment.MiddleCenter
+                        listtext.Font = labelfont
                     Case 5  ' Button
-                        buttoncop = 0
+                        jobmarked = 0
                         For io As Integer = 1 To printjobclearcount
                             ' The match key uses the same format as the marking code, printer
                             ' number, hyphen, job ref: printer 3 with job 120 gives "3-120". Only
                             ' entries with status 1 count as marked.
                             If printjobclearlist(io) = PRNO1.Text & "-" & printjobref(ns) And printjobclearstatus(io) = 1 Then
-                                buttoncop = 1
+                                jobmarked = 1
                                 Exit For
                             End If
                         Next
-                        If buttoncop = 0 Then
-                            PanelText.Text = "KEEP"
-                            PanelText.BackColor = Color.PaleGreen
+                        If jobmarked = 0 Then
+                            listtext.Text = "KEEP"
+                            listtext.BackColor = Color.PaleGreen
                         Else
-                            PanelText.Text = "DELETE"
-                            PanelText.BackColor = Color.LightCoral
+                            listtext.Text = "DELETE"
+                            listtext.BackColor = Color.LightCoral
                         End If
-                        PanelText.Width = 75
-                        PanelText.ForeColor = Color.Black
-                        PanelText.TextAlign = ContentAlignment.MiddleCenter
-                        PanelText.Font = labelfont
-                        PanelText.Cursor = Cursors.Hand
+                        listtext.Width = 75
+                        listtext.ForeColor = Color.Black
+                        listtext.TextAlign = ContentAlignment.MiddleCenter
+                        listtext.Font = labelfont
+                        listtext.Cursor = Cursors.Hand
                 End Select
-                '
-                PrinterPanel.Controls.Add(PanelText)
+                PrinterPanel.Controls.Add(listtext)
                 ' Columns are 60, 60, 60, 145 and 75 wide with 5 gaps. That gives lefts of 5, 70,
                 ' 135, 200 and 350, ending at 425 inside the 448-wide panel.
-                leftpos = leftpos + PanelText.Width + 5
+                leftpos = leftpos + listtext.Width + 5
             Next
-            '
             toppos = toppos + 30
         Next
-        '
         leftpos = 5
-        '
         If printerjobcount = 0 Then
 
-            PanelText = New PanelText("PREMPTY")
-            '
-            PanelText.BorderStyle = BorderStyle.FixedSingle
-            PanelText.Height = 25
-            PanelText.Top = 5
-            PanelText.Left = 5
-            '
-            PanelText.Visible = True
-            '
-            PanelText.Text = "No Print Jobs Found"
-            PanelText.BackColor = Color.LightCoral
-            PanelText.Width = 250
-            PanelText.ForeColor = Color.Black
-            PanelText.Font = labelfont
-            PanelText.TextAlign = ContentAlignment.MiddleCenter
-            PrinterPanel.Controls.Add(PanelText)
+            listtext = New PanelText("PREMPTY")
+            listtext.BorderStyle = BorderStyle.FixedSingle
+            listtext.Height = 25
+            listtext.Top = 5
+            listtext.Left = 5
+            listtext.Visible = True
+            listtext.Text = "No Print Jobs Found"
+            listtext.BackColor = Color.LightCoral
+            listtext.Width = 250
+            listtext.ForeColor = Color.Black
+            listtext.Font = labelfont
+            listtext.TextAlign = ContentAlignment.MiddleCenter
+            PrinterPanel.Controls.Add(listtext)
             toppos = toppos + 30
         End If
-        '
-        PanelText = New PanelText("SPACER")
+        listtext = New PanelText("SPACER")
         ' A 5-high blank control below the last row extends the scrollable area, leaving a margin
         ' under the final row.
-        PanelText.Location = New Point(leftpos, toppos)
-        PanelText.BorderStyle = BorderStyle.None
-        PanelText.BackColor = PrinterPanel.BackColor
-        PanelText.Height = 5
-        PanelText.Text = ""
-        PrinterPanel.Controls.Add(PanelText)
-        '
+        listtext.Location = New Point(leftpos, toppos)
+        listtext.BorderStyle = BorderStyle.None
+        listtext.BackColor = PrinterPanel.BackColor
+        listtext.Height = 5
+        listtext.Text = ""
+        PrinterPanel.Controls.Add(listtext)
         UseWaitCursor = False
         Cursor = Cursors.Default
-        '
         Return True
 
 errorhandler:
@@ -198,11 +170,8 @@ errorhandler:
     End Function
 
     Private Sub ButtonClose_Click(sender As System.Object, e As System.EventArgs) Handles ButtonClose.Click
-        '
         ' Back to the main screen
-        '
         subopen = 0
-        '
         MainForm.drawprintjobs()
 
         Close()
@@ -213,30 +182,23 @@ errorhandler:
     ''' reset and the main screen is redrawn.
     ''' </summary>
     Private Sub PrintJobs_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
-        '
         ' Back to the main screen
-        '
         subopen = 0
-        '
         MainForm.drawprintjobs()
 
     End Sub
 
 
     Private Sub MP_DELALL_Click(sender As System.Object, e As System.EventArgs) Handles MP_DELALL.Click
-        '
         ' Mark all for deletion
 
         printjobclearcount = 0
-        '
         For ns = 1 To printerjobcount
             printjobclearcount = printjobclearcount + 1
             printjobclearlist(printjobclearcount) = PRNO1.Text & "-" & printjobref(ns)
             printjobclearstatus(printjobclearcount) = 1
         Next
-        '
         drawprintsubjobs()
-        '
     End Sub
 
     Private Function ShellQuote(value As String) As String
@@ -254,14 +216,10 @@ errorhandler:
     Private Sub ButtonCreate_Click(sender As System.Object, e As System.EventArgs) Handles ButtonCreate.Click
         Dim printmessage As String = ""
         Dim sshcommand As String = ""
-        '
         If printjobclearcount > 0 Then
-            '
             UseWaitCursor = True
             Cursor = Cursors.WaitCursor
-            '
             Refresh()
-            '
             For ns = 1 To printjobclearcount
                 ' Only entries marked DELETE (status 1) are cancelled; those switched back to KEEP
                 ' stay. An entry holds the printer number, a hyphen and the job ref, so the job is
@@ -269,48 +227,32 @@ errorhandler:
                 ' quotes in it cannot split the command or start another one.
                 If printjobclearstatus(ns) = 1 Then
                     printmessage = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/bin/cancel lpt" & CInt(PRNO1.Text) & "-" & ShellQuote(Mid(printjobclearlist(ns), InStr(printjobclearlist(ns), "-") + 1)) & "; sleep 1", 67)
-                    updateserverlog("cancel lpt" & CStr(CInt(PRNO1.Text)) & "-" & Mid(printjobclearlist(ns), InStr(printjobclearlist(ns), "-") + 1))
+                    updateserverlog("cancel lpt" & CInt(PRNO1.Text) & "-" & Mid(printjobclearlist(ns), InStr(printjobclearlist(ns), "-") + 1))
                 End If
             Next
             ' The job list is read again, so the release below does not restart the jobs just
             ' cancelled.
             getprinterjobs(CInt(PRNO1.Text))
-            '
             UseWaitCursor = False
             Cursor = Cursors.Default
-            '
         End If
-        '
         ' Is printer disabled?
-        '
         printmessage = ""
-        '
         If PRNSTATUS.Text = "DISABLED" Then
-            '
             UseWaitCursor = True
             Cursor = Cursors.WaitCursor
-            '
             Refresh()
-            '
             printmessage = sendsshcmd(serverip, serverport, serverpassword, "sudo /usr/sbin/lpadmin -p lpt" & CInt(PRNO1.Text) & " -E ; sleep 2", 68)
-            updateserverlog("lpadmin -p lpt" & CStr(CInt(PRNO1.Text)) & " -E")
-            '   
+            updateserverlog("lpadmin -p lpt" & CInt(PRNO1.Text) & " -E")
             printmessage = sendsshcmd(serverip, serverport, serverpassword, "lpstat -p lpt" & CInt(PRNO1.Text) & " | grep disabled", 69)
-            '
             If printmessage = "" Then
-                '
                 PRNSTATUS.Text = "OK"
                 PRNSTATUS.BackColor = Color.PaleGreen
-                '
                 Refresh()
-                '
                 For ns = 1 To printerjobcount
-                    '
                     printmessage = sendsshcmd(serverip, serverport, serverpassword, "lp -d lpt" & CInt(PRNO1.Text) & " -i " & ShellQuote(printjobref(ns)) & " -H restart ; sleep 1", 70)
                 Next
-                '
                 ' Is printer still disabled?
-                '
                 printmessage = sendsshcmd(serverip, serverport, serverpassword, "lpstat -p lpt" & CInt(PRNO1.Text) & " | grep disabled", 71)
                 ' Any output from the grep means lpstat still reports the printer disabled after
                 ' the release.
@@ -318,7 +260,6 @@ errorhandler:
                     PRNSTATUS.Text = "DISABLED"
                     PRNSTATUS.BackColor = Color.LightCoral
                 End If
-                '
             Else
                 PRNSTATUS.Text = "DISABLED"
                 PRNSTATUS.BackColor = Color.LightCoral
@@ -326,24 +267,16 @@ errorhandler:
 
             UseWaitCursor = False
             Cursor = Cursors.Default
-            '
         Else
-            '
             ' Just release the print jobs
-            '
             UseWaitCursor = True
             Cursor = Cursors.WaitCursor
-            '
             Refresh()
-            '
             For ns = 1 To printerjobcount
-                '
                 printmessage = sendsshcmd(serverip, serverport, serverpassword, "lp -d lpt" & CInt(PRNO1.Text) & " -i " & ShellQuote(printjobref(ns)) & " -H restart ; sleep 1", 72)
             Next
-            '
             UseWaitCursor = False
             Cursor = Cursors.Default
-            '
         End If
 
 
@@ -354,20 +287,15 @@ errorhandler:
     End Sub
 
     Private Sub MP_REFLIST_Click(sender As System.Object, e As System.EventArgs) Handles MP_REFLIST.Click
-        '
         ' Refresh list
-        '
 
         drawprintsubjobs()
-        '
     End Sub
 
     Private Sub MP_HELP_Click(sender As System.Object, e As System.EventArgs) Handles MP_HELP.Click
-        '
         HelpScreen.HELPREF.Text = "16"
         HelpScreen.setupscreen()
         HelpScreen.Show()
-        '
 
     End Sub
 
