@@ -3,10 +3,9 @@ Public Class MainForm
     Public Function drawprinterlist()
         On Error GoTo errorhandler
 
-        Dim Font1 As New Font("Sans Serif", 9, FontStyle.Bold)
-        Dim Font2 As New Font("Sans Serif", 9, FontStyle.Regular)
-        Dim Font3 As New Font("Sans Serif", 8, FontStyle.Bold)
-        Dim Font4 As New Font("Sans Serif", 8, FontStyle.Regular)
+        Dim labelfont As New Font("Sans Serif", 9, FontStyle.Bold)
+        Dim labelfontstandard As New Font("Sans Serif", 9, FontStyle.Regular)
+        Dim labelfontS As New Font("Sans Serif", 8, FontStyle.Bold)
 
         'Set up network flag
         Dim networkflag As Integer = 0
@@ -56,9 +55,9 @@ Public Class MainForm
                     ' A negative widthadj means the form is narrower than its designer size, so
                     ' titles drop to 8 point to fit the narrower columns.
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 2
@@ -69,9 +68,9 @@ Public Class MainForm
                     titletext.Width = 245 + (widthadj * 0.5)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleLeft
                 Case 3
@@ -79,9 +78,9 @@ Public Class MainForm
                     titletext.Width = 50 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 4
@@ -89,9 +88,9 @@ Public Class MainForm
                     titletext.Width = 50 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 5
@@ -99,9 +98,9 @@ Public Class MainForm
                     titletext.Width = 50 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 6
@@ -109,9 +108,9 @@ Public Class MainForm
                     titletext.Width = 125 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
             End Select
@@ -204,14 +203,14 @@ Public Class MainForm
                         End If
 
 
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 2
                         listtext.Text = printerlistdest(s)
                         listtext.Width = 245 + (widthadj * 0.5)
                         listtext.ForeColor = Color.Green
                         listtext.BackColor = Color.LightGray
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.TextAlign = ContentAlignment.MiddleLeft
                     Case 3
                         If printerlistjobs(s) > 0 Then
@@ -223,7 +222,7 @@ Public Class MainForm
                         End If
                         listtext.Width = 50 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.Cursor = Cursors.Hand 'Set cursor to hand icon
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 4
@@ -236,7 +235,7 @@ Public Class MainForm
                         End If
                         listtext.Width = 50 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 5
                         If printerlistforms(s) = True Then
@@ -248,7 +247,7 @@ Public Class MainForm
                         End If
                         listtext.Width = 50 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 6
                         If printerliststatus(s) = 0 Then
@@ -263,7 +262,7 @@ Public Class MainForm
 
                         listtext.Width = 125 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                 End Select
                 'Add new title to panel array
@@ -292,7 +291,7 @@ Public Class MainForm
             nopage.BackColor = Color.LightCoral
             nopage.Width = 125 + (widthadj * 0.2)
             nopage.ForeColor = Color.Black
-            nopage.Font = Font1
+            nopage.Font = labelfont
             nopage.TextAlign = ContentAlignment.MiddleCenter
             PrinterPanel.Controls.Add(nopage)
             ypos = ypos + 30
@@ -347,10 +346,9 @@ errorhandler:
     Public Function drawnextprinterlistpage()
         On Error GoTo errorhandler
 
-        Dim Font1 As New Font("Sans Serif", 9, FontStyle.Bold)
-        Dim Font2 As New Font("Sans Serif", 9, FontStyle.Regular)
-        Dim Font3 As New Font("Sans Serif", 8, FontStyle.Bold)
-        Dim Font4 As New Font("Sans Serif", 8, FontStyle.Regular)
+        Dim labelfont As New Font("Sans Serif", 9, FontStyle.Bold)
+        Dim labelfontstandard As New Font("Sans Serif", 9, FontStyle.Regular)
+        Dim labelfontS As New Font("Sans Serif", 8, FontStyle.Bold)
         Dim networkflag As Integer = 0
 
         'Remove all previous list postings
@@ -407,14 +405,14 @@ errorhandler:
                             listtext.BackColor = Color.LightCoral
                         End If
 
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 2
                         listtext.Text = printerlistdest(s)
                         listtext.Width = 245 + (widthadj * 0.5)
                         listtext.ForeColor = Color.Green
                         listtext.BackColor = Color.LightGray
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.TextAlign = ContentAlignment.MiddleLeft
                     Case 3
                         If printerlistjobs(s) > 0 Then
@@ -426,7 +424,7 @@ errorhandler:
                         End If
                         listtext.Width = 50 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.Cursor = Cursors.Hand 'Set cursor to hand icon
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 4
@@ -439,7 +437,7 @@ errorhandler:
                         End If
                         listtext.Width = 50 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 5
                         If printerlistforms(s) = True Then
@@ -451,7 +449,7 @@ errorhandler:
                         End If
                         listtext.Width = 50 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                     Case 6
                         If printerliststatus(s) = 0 Then
@@ -466,7 +464,7 @@ errorhandler:
 
                         listtext.Width = 125 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                         listtext.TextAlign = ContentAlignment.MiddleCenter
                 End Select
                 'Add new title to panel array
@@ -493,7 +491,7 @@ errorhandler:
             nopage.BackColor = Color.LightCoral
             nopage.Width = 125 + (widthadj * 0.2)
             nopage.ForeColor = Color.Black
-            nopage.Font = Font1
+            nopage.Font = labelfont
             nopage.TextAlign = ContentAlignment.MiddleCenter
             PrinterPanel.Controls.Add(nopage)
             ypos = ypos + 30
@@ -561,10 +559,9 @@ errorhandler:
     Public Function drawprintjobs()
         On Error GoTo errorhandler
 
-        Dim Font1 As New Font("Sans Serif", 9, FontStyle.Bold)
-        Dim Font2 As New Font("Sans Serif", 9, FontStyle.Regular)
-        Dim Font3 As New Font("Sans Serif", 8, FontStyle.Bold)
-        Dim Font4 As New Font("Sans Serif", 8, FontStyle.Regular)
+        Dim labelfont As New Font("Sans Serif", 9, FontStyle.Bold)
+        Dim labelfontstandard As New Font("Sans Serif", 9, FontStyle.Regular)
+        Dim labelfontS As New Font("Sans Serif", 8, FontStyle.Bold)
 
         'Set up network flag
         Dim networkflag As Integer = 0
@@ -605,9 +602,9 @@ errorhandler:
                     titletext.Width = 75 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 2
@@ -618,9 +615,9 @@ errorhandler:
                     titletext.Width = 75 + (widthadj * 0.2)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 3
@@ -628,9 +625,9 @@ errorhandler:
                     titletext.Width = 75 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 4
@@ -638,9 +635,9 @@ errorhandler:
                     titletext.Width = 75 + (widthadj * 0.2)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 5
@@ -648,9 +645,9 @@ errorhandler:
                     titletext.Width = 75 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 6
@@ -658,9 +655,9 @@ errorhandler:
                     titletext.Width = 145 + (widthadj * 0.2)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
                 Case 7
@@ -668,9 +665,9 @@ errorhandler:
                     titletext.Width = 75 + (widthadj * 0.1)
                     titletext.ForeColor = Color.Black
                     If widthadj < 0 Then
-                        titletext.Font = Font3
+                        titletext.Font = labelfontS
                     Else
-                        titletext.Font = Font1
+                        titletext.Font = labelfont
                     End If
                     titletext.TextAlign = ContentAlignment.MiddleCenter
             End Select
@@ -749,28 +746,28 @@ errorhandler:
                             listtext.BackColor = Color.LightCoral
                         End If
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                     Case 2
                         listtext.Text = printjobref(s)
                         listtext.Width = 75 + (widthadj * 0.2)
                         listtext.ForeColor = Color.Green
                         listtext.BackColor = Color.LightGray
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                     Case 3
                         listtext.Text = printjobowner(s)
                         listtext.BackColor = Color.LightBlue
                         listtext.Width = 75 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                     Case 4
                         listtext.Text = printjobsize(s)
                         listtext.BackColor = Color.LightBlue
                         listtext.Width = 75 + (widthadj * 0.2)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleRight
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                     Case 5
                         listtext.Text = printjobweekday(s)
                         ' printjoboverdue 1 paints the day, date and time cells coral. Any other
@@ -783,7 +780,7 @@ errorhandler:
                         listtext.Width = 75 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                     Case 6
                         ' CInt then "00" pads the day to two digits, so "7" becomes "07". A day
                         ' value that is not numeric raises an error and lands in errorhandler.
@@ -796,7 +793,7 @@ errorhandler:
                         listtext.Width = 145 + (widthadj * 0.2)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                     Case 7
                         ' Keeps the first five characters, so "14:32:10" shows as "14:32".
                         listtext.Text = Strings.Left(printjobtime(s), 5)
@@ -808,7 +805,7 @@ errorhandler:
                         listtext.Width = 75 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                 End Select
                 'Add new title to panel array
                 PrinterPanel.Controls.Add(listtext)
@@ -834,7 +831,7 @@ errorhandler:
             nopage.BackColor = Color.LightCoral
             nopage.Width = 250 + (widthadj * 0.2)
             nopage.ForeColor = Color.Black
-            nopage.Font = Font1
+            nopage.Font = labelfont
             nopage.TextAlign = ContentAlignment.MiddleCenter
             PrinterPanel.Controls.Add(nopage)
             ypos = ypos + 30
@@ -881,10 +878,9 @@ errorhandler:
     Public Function drawnextprintjobspage()
         On Error GoTo errorhandler
 
-        Dim Font1 As New Font("Sans Serif", 9, FontStyle.Bold)
-        Dim Font2 As New Font("Sans Serif", 9, FontStyle.Regular)
-        Dim Font3 As New Font("Sans Serif", 8, FontStyle.Bold)
-        Dim Font4 As New Font("Sans Serif", 8, FontStyle.Regular)
+        Dim labelfont As New Font("Sans Serif", 9, FontStyle.Bold)
+        Dim labelfontstandard As New Font("Sans Serif", 9, FontStyle.Regular)
+        Dim labelfontS As New Font("Sans Serif", 8, FontStyle.Bold)
 
         'Set up network flag
         Dim networkflag As Integer = 0
@@ -937,28 +933,28 @@ errorhandler:
                             listtext.BackColor = Color.LightCoral
                         End If
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                     Case 2
                         listtext.Text = printjobref(s)
                         listtext.Width = 75 + (widthadj * 0.2)
                         listtext.ForeColor = Color.Green
                         listtext.BackColor = Color.LightGray
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                     Case 3
                         listtext.Text = printjobowner(s)
                         listtext.BackColor = Color.LightBlue
                         listtext.Width = 75 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                     Case 4
                         listtext.Text = printjobsize(s)
                         listtext.BackColor = Color.LightBlue
                         listtext.Width = 75 + (widthadj * 0.2)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleRight
-                        listtext.Font = Font2
+                        listtext.Font = labelfontstandard
                     Case 5
                         listtext.Text = printjobweekday(s)
                         If printjoboverdue(s) = 1 Then
@@ -969,7 +965,7 @@ errorhandler:
                         listtext.Width = 75 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                     Case 6
                         listtext.Text = Format(CInt(printjobday(s)), "00") & "-" & printjobmonth(s) & "-" & printjobyear(s)
                         If printjoboverdue(s) = 1 Then
@@ -980,7 +976,7 @@ errorhandler:
                         listtext.Width = 145 + (widthadj * 0.2)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                     Case 7
                         listtext.Text = Strings.Left(printjobtime(s), 5)
                         If printjoboverdue(s) = 1 Then
@@ -991,7 +987,7 @@ errorhandler:
                         listtext.Width = 75 + (widthadj * 0.1)
                         listtext.ForeColor = Color.Black
                         listtext.TextAlign = ContentAlignment.MiddleCenter
-                        listtext.Font = Font1
+                        listtext.Font = labelfont
                 End Select
                 'Add new title to panel array
                 PrinterPanel.Controls.Add(listtext)
@@ -1017,7 +1013,7 @@ errorhandler:
             nopage.BackColor = Color.LightCoral
             nopage.Width = 125 + (widthadj * 0.2)
             nopage.ForeColor = Color.Black
-            nopage.Font = Font1
+            nopage.Font = labelfont
             nopage.TextAlign = ContentAlignment.MiddleCenter
             PrinterPanel.Controls.Add(nopage)
             ypos = ypos + 30

@@ -695,10 +695,8 @@ endofsub:
     ''' </summary>
     Public Function redrawprinterpanel()
 
-        Dim startfont As New Font("Sans Serif", 9, FontStyle.Bold)
-        Dim sourcestartfont As New Font("Sans Serif", 9, FontStyle.Regular)
-        Dim startfonts As New Font("Sans Serif", 8, FontStyle.Bold)
-        Dim sourcestartfonts As New Font("Sans Serif", 8, FontStyle.Regular)
+        Dim labelfont As New Font("Sans Serif", 9, FontStyle.Bold)
+        Dim labelfontS As New Font("Sans Serif", 8, FontStyle.Bold)
 
         ' Nothing is laid out until formready is set.
         If formready = 0 Then
@@ -714,9 +712,9 @@ endofsub:
                 ' A negative widthadj switches to the 8-point font so the text fits the narrower
                 ' columns.
                 If widthadj < 0 Then
-                    c.Font = startfonts
+                    c.Font = labelfontS
                 Else
-                    c.Font = startfont
+                    c.Font = labelfont
                 End If
 
                 Select Case Mid(c.Name, 4, 1)
@@ -740,9 +738,9 @@ endofsub:
                 End Select
             ElseIf Left(c.Name, 3) = "PJL" Then
                 If widthadj < 0 Then
-                    c.Font = startfonts
+                    c.Font = labelfontS
                 Else
-                    c.Font = startfont
+                    c.Font = labelfont
                 End If
 
                 Select Case Mid(c.Name, 4, 1)
@@ -778,9 +776,9 @@ endofsub:
         For Each c As Control In MainForm.TitlePanel.Controls
             If Left(c.Name, 3) = "PRT" Then
                 If widthadj < 0 Then
-                    c.Font = startfonts
+                    c.Font = labelfontS
                 Else
-                    c.Font = startfont
+                    c.Font = labelfont
                 End If
 
                 Select Case Mid(c.Name, 4, 1)
@@ -801,9 +799,9 @@ endofsub:
                 End Select
             ElseIf Left(c.Name, 3) = "PJT" Then
                 If widthadj < 0 Then
-                    c.Font = startfonts
+                    c.Font = labelfontS
                 Else
-                    c.Font = startfont
+                    c.Font = labelfont
                 End If
 
                 Select Case Mid(c.Name, 4, 1)
