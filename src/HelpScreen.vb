@@ -34,7 +34,7 @@ Public Class HelpScreen
         subtextfont = New Font("Sans Serif", 10, FontStyle.Bold)
 
         Dim maxcontents As Integer
-        Dim contentheightstep, contentheight As Integer
+        Dim contentheightstep As Integer
         Dim contentwidthstep, contentwidth As Integer
         contentheightstep = 100
         contentwidthstep = 5
@@ -109,12 +109,12 @@ Public Class HelpScreen
             End If
         Next i
 
-        Dim index_userstop As Integer
-        index_userstop = 9
+        Dim indexrows As Integer
+        indexrows = 9
         ' There are 9 rows per column, plus a margin row. With a height of 522 the step is 522 /
         ' 11 = 47.45, stored as 47. That is under 64, so imageheight becomes 24 (23.5 rounded to
         ' even) and the smaller subtitle font is used.
-        contentheightstep = (IndexPanel.Height / (index_userstop + 2))
+        contentheightstep = (IndexPanel.Height / (indexrows + 2))
         If contentheightstep < 64 Then
             imageheight = contentheightstep / 2
             texttopadj = 8
@@ -129,8 +129,8 @@ Public Class HelpScreen
         For i = 1 To maxcontents
             ' Entry 10 starts a second column at the form's centre, and the rows begin again from
             ' the first step.
-            If i = (index_userstop + 1) Then
-                contentheightstep = (IndexPanel.Height / (index_userstop + 2))
+            If i = (indexrows + 1) Then
+                contentheightstep = (IndexPanel.Height / (indexrows + 2))
                 contentwidth = Me.Width / 2
             End If
 
@@ -191,7 +191,7 @@ Public Class HelpScreen
             IndexPanel.Controls.Add(HELPINDEXSUBTEXT)
 
             ' The step is recomputed from the current panel height, so the rows follow resizes.
-            contentheightstep = contentheightstep + CInt(IndexPanel.Height / (index_userstop + 2))
+            contentheightstep = contentheightstep + CInt(IndexPanel.Height / (indexrows + 2))
 
         Next
 

@@ -7,7 +7,7 @@ Public Class NewPrinter
     ''' the gap.
     ''' </summary>
     Public Function setupscreen(ByVal setuptype As Integer)
-        Dim counter, counter2, lastslash As Integer
+        Dim counter, numberused, listno As Integer
         Dim newstr As String = ""
 
         If setuptype = 1 Then
@@ -69,16 +69,16 @@ Public Class NewPrinter
         PRNO3.Items.Add("N/A")
         PRNO3.Items.Add("AUTO")
         For counter = 1 To 999
-            counter2 = 0
-            For lastslash = 1 To printercount
+            numberused = 0
+            For listno = 1 To printercount
                 ' This is a string comparison, so printerlistno entries must be three-digit,
                 ' zero-padded text. An entry of "7" would not block "007".
-                If Format(counter, "000") = printerlistno(lastslash) Then
-                    counter2 = 1
+                If Format(counter, "000") = printerlistno(listno) Then
+                    numberused = 1
                     Exit For
                 End If
             Next
-            If counter2 = 0 Then
+            If numberused = 0 Then
                 PRNO1.Items.Add(Format(counter, "000"))
                 PRNO2.Items.Add(Format(counter, "000"))
                 PRNO3.Items.Add(Format(counter, "000"))
@@ -92,7 +92,7 @@ Public Class NewPrinter
 
         ' Dir returns the folder name when it exists and an empty string when it does not. The
         ' folder is created on first use so GetFiles below does not fail.
-        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> UCase("IBCOSPPD") Then
+        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> "IBCOSPPD" Then
             MkDir(localpath("c:\ibcosppd"))
         End If
 
@@ -110,7 +110,6 @@ Public Class NewPrinter
         MP_HELP.Cursor = Cursors.Hand
         MP_NEWIP.Cursor = Cursors.Hand
         MP_CHECKIP.Cursor = Cursors.Hand
-        MP_NEWIP.Cursor = Cursors.Hand
         MP_OPENDIR.Cursor = Cursors.Hand
         MP_REFLIST.Cursor = Cursors.Hand
 
@@ -286,7 +285,7 @@ Public Class NewPrinter
         Return value.Replace("\", "\\").Replace(Chr(34), "\" & Chr(34)).Replace("$", "\$").Replace("`", "\`")
     End Function
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles ButtonClose.Click
+    Private Sub ButtonClose_Click(sender As System.Object, e As System.EventArgs) Handles ButtonClose.Click
         subopen = 0
         Me.Close()
     End Sub
@@ -326,7 +325,7 @@ Public Class NewPrinter
     Private Sub MP_REFLIST_Click(sender As System.Object, e As System.EventArgs) Handles MP_REFLIST.Click
         Dim newstr As String = ""
 
-        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> UCase("IBCOSPPD") Then
+        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> "IBCOSPPD" Then
             MkDir(localpath("c:\ibcosppd"))
         End If
 
@@ -344,7 +343,7 @@ Public Class NewPrinter
     Private Sub ButtonCreate_Click(sender As System.Object, e As System.EventArgs) Handles ButtonCreate.Click
         Dim retval As String
         Dim printerfree, maketype As Integer
-        Dim freecount() As Integer
+        Dim usednumbers() As Integer
         Dim answer, failed, endmessage As String
         Dim freemanno, freeautono, freeauto2no As Integer
         Dim lpdesc As String
@@ -353,7 +352,7 @@ Public Class NewPrinter
         Dim printerno As String = ""
         Dim copypprname, lnetport As String
         Dim lprintertype As String = ""
-        Dim counter, lastslash As Integer
+        Dim counter, listno As Integer
         Dim success As Boolean
 
         copypprname = ""
@@ -366,18 +365,18 @@ Public Class NewPrinter
         ' Indexes 0 to 1199, where 1 marks a number already used on the server. Indexes 1 to 999
         ' are filled from the printer list. The AUTO rows look up to 200 past a base number, so
         ' 1000 to 1199 are marked used, as printer numbers have three digits.
-        ReDim freecount(1199)
+        ReDim usednumbers(1199)
         For counter = 1000 To 1199
-            freecount(counter) = 1
+            usednumbers(counter) = 1
         Next
         printerfree = 0
         retval = ""
         endmessage = ""
 
         For counter = 1 To 999
-            For lastslash = 1 To printercount
-                If Format(counter, "000") = printerlistno(lastslash) Then
-                    freecount(counter) = 1
+            For listno = 1 To printercount
+                If Format(counter, "000") = printerlistno(listno) Then
+                    usednumbers(counter) = 1
                     Exit For
                 End If
             Next
@@ -423,7 +422,7 @@ Public Class NewPrinter
             If PRNO2.Text <> "AUTO" And PRNO3.Text <> "AUTO" Then
                 For counter = 1 To 999
                     printerfree = 0
-                    success = freecount(counter) = 1
+                    success = usednumbers(counter) = 1
                     If success = True Then
                         printerfree = 1
                     End If
@@ -458,7 +457,7 @@ Public Class NewPrinter
                     freeauto2no = 0
                     printerfree = 0
                     If PRNO1.Text = "AUTO" Then
-                        If freecount(counter) = 0 Then
+                        If usednumbers(counter) = 0 Then
                             freemanno = counter
                             printerfree = 1
                         Else
@@ -471,7 +470,7 @@ Public Class NewPrinter
                     ' free number that differs from it.
                     If PRNO2.Text = "AUTO" And printerfree = 1 Then
                         If PRNO1.Text <> "AUTO" Then
-                            If freecount(counter) = 0 Then
+                            If usednumbers(counter) = 0 Then
                                 If IsNumeric(PRNO1.Text) = True Then
                                     If CInt(PRNO1.Text) <> counter Then
                                         freeautono = counter
@@ -485,14 +484,14 @@ Public Class NewPrinter
                             End If
                         Else
                             If PRTYPE2.Text = "FORMS" Then
-                                If freecount(counter + 100) = 0 Then
+                                If usednumbers(counter + 100) = 0 Then
                                     freeautono = counter + 100
                                     printerfree = 1
                                 Else
                                     printerfree = 0
                                 End If
                             Else
-                                If freecount(counter + 1) = 0 Then
+                                If usednumbers(counter + 1) = 0 Then
                                     freeautono = counter + 1
                                     printerfree = 1
                                 Else
@@ -506,7 +505,7 @@ Public Class NewPrinter
                     ' the same base counter as the second row.
                     If PRNO3.Text = "AUTO" And printerfree = 1 Then
                         If PRNO1.Text <> "AUTO" And PRNO2.Text <> "AUTO" Then
-                            If freecount(counter) = 0 Then
+                            If usednumbers(counter) = 0 Then
                                 If IsNumeric(PRNO1.Text) = True And IsNumeric(PRNO2.Text) = True Then
                                     If CInt(PRNO1.Text) <> counter And CInt(PRNO2.Text) <> counter Then
                                         freeauto2no = counter
@@ -521,14 +520,14 @@ Public Class NewPrinter
                         Else
                             If PRTYPE3.Text = "FORMS" Then
                                 If PRTYPE2.Text = "FORMS" Then
-                                    If freecount(counter + 200) = 0 Then
+                                    If usednumbers(counter + 200) = 0 Then
                                         freeauto2no = counter + 200
                                         printerfree = 1
                                     Else
                                         printerfree = 0
                                     End If
                                 Else
-                                    If freecount(counter + 100) = 0 Then
+                                    If usednumbers(counter + 100) = 0 Then
                                         freeauto2no = counter + 100
                                         printerfree = 1
                                     Else
@@ -536,7 +535,7 @@ Public Class NewPrinter
                                     End If
                                 End If
                             Else
-                                If freecount(counter + 2) = 0 Then
+                                If usednumbers(counter + 2) = 0 Then
                                     freeauto2no = counter + 2
                                     printerfree = 1
                                 Else
@@ -557,19 +556,19 @@ Public Class NewPrinter
                     freeautono = 0
                     freeauto2no = 0
                     For counter = 1 To 999
-                        If freecount(counter) = 0 Then
+                        If usednumbers(counter) = 0 Then
                             freemanno = counter
                             Exit For
                         End If
                     Next
                     For counter = freemanno + 1 To 999
-                        If freecount(counter) = 0 Then
+                        If usednumbers(counter) = 0 Then
                             freeautono = counter
                             Exit For
                         End If
                     Next
                     For counter = freeautono + 1 To 999
-                        If freecount(counter) = 0 Then
+                        If usednumbers(counter) = 0 Then
                             freeauto2no = counter
                             Exit For
                         End If
@@ -990,7 +989,7 @@ Public Class NewPrinter
     End Sub
 
     Private Sub MP_OPENDIR_Click(sender As System.Object, e As System.EventArgs) Handles MP_OPENDIR.Click
-        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> UCase("IBCOSPPD") Then
+        If UCase(Dir(localpath("c:\ibcosppd"), vbDirectory)) <> "IBCOSPPD" Then
             MkDir(localpath("c:\ibcosppd"))
         End If
 
