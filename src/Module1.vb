@@ -427,7 +427,9 @@ endofsub:
         ' "010...", whereas unpadded "10" would come before "2".
         Array.Sort(printerlist)
 
-        LoginScreen.ProgressBar1.Value = LoginScreen.ProgressBar1.Value + 10
+        If LoginScreen.ProgressBar1.Value < 100 Then
+            LoginScreen.ProgressBar1.Value = LoginScreen.ProgressBar1.Value + 10
+        End If
         LoginScreen.ProgressBar1.Refresh()
 
         ' -1 gives one name per line, and --color=never keeps terminal colour codes out of the

@@ -43,22 +43,26 @@ Public Class LoginTests
         MakeQueue(902, disabled:=True)
         Try
             Login()
-            UI(Sub()
-                   Dim panel = Forms.MainForm.PrinterPanel
-                   Assert.Contains("socket://127.0.0.5:9100", Cell(panel, "PRL2", "901").Text)
-                   Assert.Equal("2", Cell(panel, "PRL3", "901").Text)
-                   Assert.Equal("Yes", Cell(panel, "PRL4", "901").Text)
-                   Assert.Equal("Yes", Cell(panel, "PRL5", "901").Text)
-                   Assert.Equal("Enabled", Cell(panel, "PRL6", "901").Text)
-                   Assert.Equal("None", Cell(panel, "PRL3", "902").Text)
-                   Assert.Equal("No", Cell(panel, "PRL5", "902").Text)
-                   Assert.Equal("Disabled", Cell(panel, "PRL6", "902").Text)
-                   Assert.Equal(Color.LightCoral, Cell(panel, "PRL1", "902").BackColor)
-                   Dim oldrow = Cell(panel, "PRL1", "901")
-                   Dim oldtitle = Forms.MainForm.TitlePanel.Controls(0)
-                   Raise(Forms.MainForm.MP_RefreshList, "Click")
-                   Assert.True(oldrow.IsDisposed AndAlso oldtitle.IsDisposed)
-               End Sub)
+            Dim titles = UI(Sub()
+                            Dim panel = Forms.MainForm.PrinterPanel
+                            Dim oldrow = Cell(panel, "PRL1", "901")
+                            Dim oldtitle = Forms.MainForm.TitlePanel.Controls(0)
+                            ' Each redraw advances the login's progress bar; three in a row must not pass its maximum.
+                            For redraw = 1 To 3
+                                Raise(Forms.MainForm.MP_RefreshList, "Click")
+                            Next
+                            Assert.True(oldrow.IsDisposed AndAlso oldtitle.IsDisposed)
+                            Assert.Contains("socket://127.0.0.5:9100", Cell(panel, "PRL2", "901").Text)
+                            Assert.Equal("2", Cell(panel, "PRL3", "901").Text)
+                            Assert.Equal("Yes", Cell(panel, "PRL4", "901").Text)
+                            Assert.Equal("Yes", Cell(panel, "PRL5", "901").Text)
+                            Assert.Equal("Enabled", Cell(panel, "PRL6", "901").Text)
+                            Assert.Equal("None", Cell(panel, "PRL3", "902").Text)
+                            Assert.Equal("No", Cell(panel, "PRL5", "902").Text)
+                            Assert.Equal("Disabled", Cell(panel, "PRL6", "902").Text)
+                            Assert.Equal(Color.LightCoral, Cell(panel, "PRL1", "902").BackColor)
+                        End Sub)
+            Assert.Empty(titles)
         Finally
             RemoveQueues(901, 902)
         End Try
