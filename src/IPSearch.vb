@@ -47,6 +47,16 @@ Public Class IPSearch
         Dim iptext As PanelText
 
         network = CInt(lastip1.Text) & "." & CInt(lastip2.Text) & "." & CInt(lastip3.Text) & "."
+        ' Every printer's address counts, so a search is cleared and the full list drawn first, as
+        ' Printer List / Status does. The edit screen's row then moves, so it is found again.
+        MainForm.PSEARCH.Text = ""
+        MainForm.CurrentList.Text = "0"
+        MainForm.drawprinterlist()
+        If SourceForm.Text = "2" Then
+            For ns = 1 To printercount
+                If printerlistno(ns) = EditPrinter.PRNO1.Text Then EditPrinter.PRREF.Text = ns
+            Next
+        End If
         clearcontrols(PrinterPanel)
         For octet = 1 To 254
             address = network & octet

@@ -57,6 +57,12 @@ Public Class NewPrinter
             Me.Height = Me.Height - (583 - ButtonCreate.Top)
         End If
 
+        ' The lists and the create checks must see every printer, so a search is cleared and the
+        ' full list drawn first, as Printer List / Status does.
+        MainForm.PSEARCH.Text = ""
+        MainForm.CurrentList.Text = "0"
+        MainForm.drawprinterlist()
+
         ' "N/A" and "AUTO" always head each list. After them come only the numbers 001 to 999 that
         ' are not already in printerlistno(1..printercount).
         PRNO1.Items.Clear()

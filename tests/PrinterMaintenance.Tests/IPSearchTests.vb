@@ -35,14 +35,20 @@ Public Class IPSearchTests
     <Fact>
     Public Sub IPSearch_from_the_edit_screen_falls_back_to_the_server_network_and_returns_on_close()
         MakeQueue(941, address:="127.0.0.11")
+        MakeQueue(939, address:="127.0.0.13")
         Try
             Login()
             UI(Sub()
+                   ' The search leaves only 941 in the main list; 939's address is still in use.
+                   Forms.MainForm.PSEARCH.Text = "941"
+                   Handler(Forms.MainForm, "PSEARCH_KeyDown", New KeyEventArgs(Keys.Return))
                    Raise(Cell(Forms.MainForm.PrinterPanel, "PRL1", "941"), "DoubleClick")
                    Dim edit = Forms.EditPrinter
                    edit.IPNO1.Text = ""
                    Raise(edit.MP_NEWIP, "Click")
                    Assert.Equal({"127", "0", "0"}, {Forms.IPSearch.lastip1.Text, Forms.IPSearch.lastip2.Text, Forms.IPSearch.lastip3.Text})
+                   Assert.Contains("939", Forms.IPSearch.PrinterPanel.Controls("IPL1013").Text)
+                   Assert.Equal("941", printerlistno(CInt(edit.PRREF.Text)))
                    Forms.IPSearch.lastip3.Text = "1"
                    Dim oldrow = Forms.IPSearch.PrinterPanel.Controls("IPL0012")
                    Raise(Forms.IPSearch.MP_REFLIST, "Click")
@@ -53,7 +59,7 @@ Public Class IPSearchTests
                    Raise(edit.ButtonClose, "Click")
                End Sub)
         Finally
-            RemoveQueues(941)
+            RemoveQueues(939, 941)
         End Try
     End Sub
 End Class

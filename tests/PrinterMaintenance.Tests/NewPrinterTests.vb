@@ -26,6 +26,33 @@ Public Class NewPrinterTests
     End Sub
 
     <Fact>
+    Public Sub Under_a_search_the_number_list_and_AUTO_still_skip_the_hidden_printers()
+        Login()
+        Dim used = printerlistno.Take(printercount + 1).Skip(1).Select(Function(n) CInt(n)).ToList()
+        Dim free = Enumerable.Range(1, 999).Where(Function(n) Not used.Contains(n) AndAlso n <> 964).Take(2).ToList()
+        MakeQueue(free(0))
+        MakeQueue(964)
+        Try
+            UI(Sub()
+                   ' The search leaves only 964 in the main list.
+                   Forms.MainForm.PSEARCH.Text = "964"
+                   Handler(Forms.MainForm, "PSEARCH_KeyDown", New KeyEventArgs(Keys.Return))
+                   Raise(Forms.MainForm.Button3PrintNew, "Click")
+                   Dim np = Forms.NewPrinter
+                   Assert.DoesNotContain(Format(free(0), "000"), np.PRNO1.Items.Cast(Of String))
+                   np.PRNO1.Text = "AUTO"
+                   np.PRTYPE1.Text = "NONPCL"
+                   FillIP(np, "6")
+                   Raise(np.ButtonCreate, "Click")
+               End Sub)
+            Assert.Contains("device for lpt" & free(0) & ": socket://127.0.0.5:9100", Queue(free(0)))
+            Assert.Contains("device for lpt" & free(1) & ": socket://127.0.0.6:9100", Queue(free(1)))
+        Finally
+            RemoveQueues(free(0), free(1), 964)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Advanced_auto_numbers_follow_the_forms_offsets_and_the_location_goes_into_the_address()
         Login()
         Dim used = printerlistno.Take(printercount + 1).Skip(1).Select(Function(n) CInt(n)).ToList()
